@@ -764,10 +764,10 @@ Module Flashing_Firmware
                 frmMain.SerialPort1.DiscardInBuffer()
                 frmMain.SerialPort1.Write(txbuffer, 0, Len(temp))
                 bytes = 0
-                X = Timer
+                X = DateAndTime.Timer
                 Do Until bytes >= 7 Or tout > X + 10
                     bytes = frmMain.SerialPort1.BytesToRead
-                    tout = Timer
+                    tout = DateAndTime.Timer
                 Loop
                 ' ReDim(bytes) makes bytes + 1 elements and the loop below reads them all. Echo
                 ' therefore ends with one Chr(0).
@@ -794,10 +794,10 @@ Module Flashing_Firmware
                 frmMain.SerialPort1.DiscardInBuffer()
                 frmMain.SerialPort1.Write(txbuffer, 0, Len(temp))
                 bytes = 0
-                X = Timer
+                X = DateAndTime.Timer
                 Do Until bytes >= 4 Or tout > X + 10
                     bytes = frmMain.SerialPort1.BytesToRead
-                    tout = Timer
+                    tout = DateAndTime.Timer
                 Loop
                 ReDim rxbuffer(bytes)
                 frmMain.SerialPort1.Read(rxbuffer, 0, bytes)
@@ -894,7 +894,7 @@ tryagain:
         If SendChar("?", 2, 1, Echo) = False Then Exit Function
 
 
-        X = Timer
+        X = DateAndTime.Timer
         Do
 
             SendChar("?", 2, 1, Echo)
@@ -919,14 +919,14 @@ tryagain:
             loopcnt = 0
             Ping_Error = Ping_Error + 1
 
-        Loop Until loopcnt = 4 Or Timer >= X + 8
+        Loop Until loopcnt = 4 Or DateAndTime.Timer >= X + 8
         If loopcnt = 4 Then
             SendChar(" ", 2, 1, Echo)
             Comm.Sleep(15)
             PingBoot = True
             Exit Function
         Else
-            MsgBox("NoResponseCount " & CStr(Ping_Error) & " ResponseCount " & CStr(loopcnt) & " vb.timer-STARTTIME " & CStr(Timer - X))
+            MsgBox("NoResponseCount " & CStr(Ping_Error) & " ResponseCount " & CStr(loopcnt) & " vb.timer-STARTTIME " & CStr(DateAndTime.Timer - X))
 
             ' cont1 survives the GoTo, so after a timeout the user is asked once to replug and one
             ' more round runs. A second timeout returns False.
@@ -1045,13 +1045,13 @@ tryagain:
         If InBoot = False Then
             ' put the radio into boot mode
             SendCommandToRadio("*04", 1, Echo, 6)
-            nRetVal = Timer
+            nRetVal = DateAndTime.Timer
             ' The radio is first waited on to drop the connection, up to 10 s, then to come back,
             ' up to 10 s. A late reconnect still continues if Connected is True by then.
             Do Until Connected = False Or nNow > nRetVal + 10
                 'loop until we are connect to bootloader, or we timeout
                 Application.DoEvents()
-                nNow = Timer
+                nNow = DateAndTime.Timer
             Loop
 
             If (nNow > (nRetVal + 10)) Then
@@ -1059,11 +1059,11 @@ tryagain:
                 Exit Function
             End If
 
-            nRetVal = Timer
+            nRetVal = DateAndTime.Timer
             Do Until (Connected = True Or nNow > (nRetVal + 10))
                 'loop until we are connect to bootloader, or we timeout
                 Application.DoEvents()
-                nNow = Timer
+                nNow = DateAndTime.Timer
             Loop
 
 
@@ -1353,12 +1353,12 @@ reprogram:
             MyCounter = 0
 
             'give 10 sec timeout
-            nRetVal = Timer
+            nRetVal = DateAndTime.Timer
             Do Until (MyCounter >= 98 Or (nNow > nRetVal + 10))
 
                 'MUST COMMENT OUT if not in boot mode2
                 MyCounter = frmMain.SerialPort1.BytesToRead
-                nNow = Timer
+                nNow = DateAndTime.Timer
             Loop
 
             ' At least 98 reply bytes are awaited. Bytes 97 and 98 carry the 16-bit sum, which is
@@ -1446,12 +1446,12 @@ reprogram1:
         MyCounter = 0
 
         'give 10 sec timeout
-        nRetVal = Timer
+        nRetVal = DateAndTime.Timer
         Do Until (MyCounter >= 98 Or (nNow > nRetVal + 10))
 
 
             MyCounter = frmMain.SerialPort1.BytesToRead
-            nNow = Timer
+            nNow = DateAndTime.Timer
         Loop
 
 
@@ -1630,14 +1630,14 @@ reprogram:
             MyCounter = 0
 
             'give 10 sec timeout
-            nRetVal = Timer
+            nRetVal = DateAndTime.Timer
             ' Exactly 2 reply bytes are expected. If extra bytes have arrived before the check,
             ' the wait runs to the 10 s timeout and the attempt counts as failed.
             Do Until (MyCounter = 2 Or (nNow > nRetVal + 10))
 
                 'MUST COMMENT OUT if not in boot mode2
                 MyCounter = frmMain.SerialPort1.BytesToRead
-                nNow = Timer
+                nNow = DateAndTime.Timer
             Loop
 
             If MyCounter = 2 Then
@@ -1725,12 +1725,12 @@ reprogram1:
             MyCounter = 0
 
             'give 10 sec timeout
-            nRetVal = Timer
+            nRetVal = DateAndTime.Timer
             Do Until (MyCounter = 2 Or (nNow > nRetVal + 10))
 
                 'MUST COMMENT OUT if not in boot mode2
                 MyCounter = frmMain.SerialPort1.BytesToRead
-                nNow = Timer
+                nNow = DateAndTime.Timer
             Loop
 
             If MyCounter = 2 Then
@@ -1802,4 +1802,22 @@ Restore_Tuning_File:
 
 
     End Sub
+    ''' <summary>
+    ''' Radio types whose firmware this module upgrades, by the radio's FCC ID.
+    ''' </summary>
+    Public Enum Firmware_FCC_ID As Byte
+        fcc_006_RLM360 = 6
+        fcc_007_HNU470 = RQX411RDA
+        fcc_008_HNU471 = RQX411RDA_NX
+        fcc_009_HNU501 = RQX411RDA_DMR
+        fcc_010_RLM360_DMR = RLMVHFUHF_DMR
+        fcc_012_RLM580 = 12
+    End Enum
+
+    Public Enum NXP_processor As Byte
+        KL25 = 4
+        DsePic33 = 5
+        MK14FX = 6
+    End Enum
+
 End Module

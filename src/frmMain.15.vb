@@ -454,7 +454,7 @@ Partial Public Class frmMain
 			' with "S3" at position 5 of a 20-character string, Right keeps 16 characters. If
 			' there is no "S3", InStr gives 0 and Right asks for Len+1 characters, so the whole
 			' string is kept.
-			S19MessageString = Right(S19MessageString, Len(S19MessageString) - InStr(S19MessageString, "S3", CompareMethod.Text) + 1)
+			S19MessageString = Strings.Right(S19MessageString, Len(S19MessageString) - InStr(S19MessageString, "S3", CompareMethod.Text) + 1)
 			Timer1.Enabled = False
 			Timer2.Enabled = False
 			Dim FileNum As Short

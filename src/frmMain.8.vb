@@ -484,9 +484,9 @@ Partial Public Class frmMain
         If tmpHold2 >= "7.96" Then
             rtbBattSvrSleepTm.Text = "8"
         Else
-            ' The string is turned back into a number and rounded to two places, e.g. 80 gives
+            ' The value is rounded to two places, e.g. 80 gives
             ' 2.5.
-            rtbBattSvrSleepTm.Text = Math.Round(CStr(RadioData.UserPrefs.PWRSTRBOFFTIM / 32), 2)
+            rtbBattSvrSleepTm.Text = Math.Round(CDbl(RadioData.UserPrefs.PWRSTRBOFFTIM / 32), 2)
         End If
         rtbBattSvrSleepTm.SelectionAlignment = HorizontalAlignment.Center
 
@@ -494,7 +494,7 @@ Partial Public Class frmMain
         If tmpHold2 >= "7.96" Then
             rtbBattSvrDelayTm.Text = "8"
         Else
-            rtbBattSvrDelayTm.Text = Math.Round(CStr(RadioData.UserPrefs.PwrStrobActiveDelay / 32), 2)
+            rtbBattSvrDelayTm.Text = Math.Round(CDbl(RadioData.UserPrefs.PwrStrobActiveDelay / 32), 2)
         End If
         rtbBattSvrDelayTm.SelectionAlignment = HorizontalAlignment.Center
 

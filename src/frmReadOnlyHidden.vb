@@ -85,7 +85,7 @@ err:
         Select Case e.KeyChar
             Case ControlChars.Back
                 'Normal back space
-            Case ControlChars.Escape
+            Case Chr(27)
                 ' Escape restores the text captured on entry or at the last Enter.
                 sender.text = OldValue
             Case ControlChars.Cr

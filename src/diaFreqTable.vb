@@ -1,0 +1,7 @@
+Option Strict Off
+Option Explicit On
+
+Public Class diaFreqTable
+    Inherits System.Windows.Forms.Form
+
+End Class
