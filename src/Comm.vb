@@ -102,8 +102,6 @@ Module Comm
     Public Function ListenForModel(ByRef HWID As Byte, ByRef Name As String, ByRef fwrev As Single, ByRef MapId As Short) As Boolean
         Dim ModelInfo As Integer
 
-        If Not SendChar("????", 0, 0, Echo) Then Return False
-        Sleep(50)
         If Not SendChar(cmd_Read_version, 8, 2, Echo) Then Return False
         If Not IsNumeric(Left(Echo, 2)) Then Return False
         HWID = CByte(Left(Echo, 2))

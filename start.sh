@@ -1,0 +1,12 @@
+#!/bin/bash
+# Starts the program: builds it if needed, makes sure of the CUPS printer "PDF", and runs it
+# under Mono in run/, the folder where plugged-in stand-in radios appear as COMn.
+set -e
+root="$(cd "$(dirname "$0")" && pwd)"
+exe="$root/src/bin/Debug/net48/LMPCPS.exe"
+[ -f "$exe" ] || dotnet build "$root/src/LMPCPS.vbproj" -v q
+pgrep -x cupsd >/dev/null || cupsd
+lpstat -p PDF >/dev/null 2>&1 || { lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd; lpadmin -d PDF; }
+mkdir -p "$root/run"
+cd "$root/run"
+MONO_IOMAP=all exec mono "$exe" "$@"
