@@ -174,7 +174,7 @@ Partial Public Class frmMain
     ''' Sends each typed key straight to the radio over SerialPort1 while the terminal view is
     ''' active. If no radio is connected, the key is refused.
     ''' </summary>
-    Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTerminal.KeyPress
         ' Keys.Tab has the same code as the tab character, so this test matches a typed Tab. Tab
         ' is swallowed and never sent to the radio.
         If e.KeyChar = Chr(Keys.Tab) Then
@@ -226,7 +226,7 @@ Partial Public Class frmMain
     ''' Stores the limit and text of the customer ID box on focus, like rtb_Enter below, but this
     ''' handler leaves the text alignment unchanged.
     ''' </summary>
-    Private Sub rtbDMRCustID_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rtbDMRCustID_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbDMRCustID.Enter
         ' sender is typed Object, so MaxLength and Text are looked up at run time. This needs late
         ' binding and a sender that has both members; any other control type fails only when this
         ' handler runs.

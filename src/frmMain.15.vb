@@ -118,7 +118,7 @@ Partial Public Class frmMain
 		End If
 	End Sub
 
-	Private Sub cmdAnalogFreqTone_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub cmdAnalogFreqTone_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAnalogFreqTone.Click
 
 		frmAnalogConvChan.ShowDialog()
 	End Sub
@@ -563,7 +563,7 @@ Partial Public Class frmMain
 		Me.Cursor = Cursors.Default
 	End Sub
 
-	Private Sub chkBatterySaverEn_click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub chkBatterySaverEn_click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkBatterySaverEn.Click
         If (chkBatterySaverEn.CheckState = CheckState.Checked) Then
             pnlBattSaver.Enabled = True
         Else

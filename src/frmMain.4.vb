@@ -421,12 +421,12 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub PageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mfilePageSetup.Click
         'open Page Setup(Layout) Dialogue Box for Printing Purposes
         NewPrint.Page_Setup(sender, e)
     End Sub
 
-    Private Sub PrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mfilePrintPreview.Click
 
         If Not CommitDMRFormData2RadioData() Then
             Exit Sub
@@ -440,7 +440,7 @@ Partial Public Class frmMain
     ''' Items are dispatched by their Name through late binding, so renaming a menu item in the
     ''' designer stops its branch from running.
     ''' </summary>
-    Public Sub mFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mfileOpen.Click, mfileSave.Click, mfilePrint.Click, mfileQuit.Click
         Dim sMenuItem As Object
 
         sMenuItem = eventSender.name
@@ -503,7 +503,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mEdit_Frequency.Click, mEditMessages.Click, mRadioID.Click, mFrequency_Table.Click, mTuneRadio.Click
 
         Dim sMenuItem As Object
         Dim MyModelName As String

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' Handles the Radio menu items. The item is picked by the sender's Name, so renaming a menu
     ''' item in the designer silently disconnects it from its branch here.
     ''' </summary>
-    Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioRead.Click, mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
         Dim statusMsg As String
         Dim HWID As Byte = Nothing
         Dim RadFrequency As Single
@@ -274,7 +274,7 @@ Partial Public Class frmMain
     ''' straight into ModelName, so ModelProperties and GetFirmwareFile run against the detected
     ''' model, not the previously loaded one.
     ''' </summary>
-    Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmradioFirmware.Click
         Dim HardwareID As Byte
         Dim RadFrequency As Single
         Dim SleepTime As Integer

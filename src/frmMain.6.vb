@@ -143,7 +143,7 @@ Partial Public Class frmMain
 
 #Region "Tune/Save button routines"
 
-    Private Sub cmdSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFreq.Click, cmdTone.Click, cmdDev.Click, cmdDTMF.Click, cmdPower.Click
 
         'Maybe here is where we figure out if they are slecting a new option or not.
         'Cause we have a radio button set to take care of that.
@@ -248,7 +248,7 @@ Partial Public Class frmMain
     ''' is the radio sent "*00" to return to standby. When no radio is connected, only the screen is
     ''' restored.
     ''' </summary>
-    Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
 
         'Just call the done subroutine
         cmdCancel_Click(sender, e)
@@ -274,7 +274,7 @@ Partial Public Class frmMain
     ''' Tune turns off the selection list and the reset button, so the active frame cannot change
     ''' while a value is being adjusted. Only Save and Cancel turn them back on.
     ''' </summary>
-    Private Sub cmdTune_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdTune_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _cmdTune_1.Click, _cmdTune_3.Click, _cmdTune_4.Click, _cmdTune_5.Click, _cmdTune_7.Click
 
         'Disable the select option
         flpSelect.Enabled = False
@@ -306,7 +306,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _cmdSave_1.Click
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _cmdSave_1.Click, _cmdSave_3.Click, _cmdSave_4.Click, _cmdSave_5.Click, _cmdSave_7.Click
 
         'Takes the data in the RBData structure and
         'stores it into the radio.
@@ -447,7 +447,7 @@ Partial Public Class frmMain
     ''' Cancel only puts OldValue back into the one box chosen by NowTuning and switches off the
     ''' transmitter. Apart from that, it sends nothing to the radio.
     ''' </summary>
-    Public Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel_1.Click, cmdCancel_3.Click, cmdCancel_4.Click, cmdCancel_5.Click, cmdCancel_7.Click
 
         'What to do if they hit exit vs save
         If Connected Then
@@ -631,7 +631,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub hsbAdjust_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles _hsbAdjust_1.Scroll, _hsbAdjust_3.Scroll
+    Private Sub hsbAdjust_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles _hsbAdjust_1.Scroll, _hsbAdjust_3.Scroll, _hsbAdjust_4.Scroll, _hsbAdjust_5.Scroll, _hsbAdjust_7.Scroll
         Static value As Byte
         Dim AdjString As String
 

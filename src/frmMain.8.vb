@@ -9,7 +9,7 @@ Imports System.Management
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub rtbDMRCustID_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub rtbDMRCustID_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rtbDMRCustID.Leave
         ' Trailing spaces are dropped before the ID is stored.
         RadioData.UserPrefs.EECust = RTrim(rtbDMRCustID.Text)
 
@@ -96,7 +96,7 @@ Partial Public Class frmMain
         Return True
 
     End Function
-    Private Sub cmdReset_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdReset.Click
         Dim ans As MsgBoxResult = MsgBox("Are you sure you want to reset all radio alignment values to the factory settings?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Reset to Factory Alignment")
         BringToFront()
         ' Cancel, Esc and closing the box all return Cancel; only OK goes on.
