@@ -285,17 +285,23 @@ Module Radio
 
     ''' <summary>
     ''' An S-record sent with its "S" changed to "N" and no line end: type, count, then count
-    ''' bytes (address, data, checksum). Data records store into the slot whose range holds the
-    ''' address; the end record is answered.
+    ''' bytes (address, data, checksum). Data records with a right checksum store into the slot
+    ''' whose range holds the address; the end record is answered.
     ''' </summary>
     Sub LoadRecord()
         Dim t As String = ReadText(1)
-        Dim rec As New List(Of Byte)(Unhex(ReadText(2)))
-        rec.AddRange(Unhex(ReadText(rec(0) * 2)))
-        If rec.Count < 2 OrElse Checksum(rec.Take(rec.Count - 1)) <> rec(rec.Count - 1) Then LoadFailed = True
+        Dim rec As New List(Of Byte)
+        Try
+            rec.AddRange(Unhex(ReadText(2)))
+            rec.AddRange(Unhex(ReadText(rec(0) * 2)))
+        Catch ex As Exception
+            ' not hex: a bad record
+        End Try
+        Dim good As Boolean = rec.Count > 1 AndAlso Checksum(rec.Take(rec.Count - 1)) = rec(rec.Count - 1)
+        If Not good Then LoadFailed = True
         Dim alen As Integer = "0123456789".IndexOf(t)
         alen = If(alen < 0, 0, {2, 2, 3, 4, 0, 2, 3, 4, 3, 2}(alen))
-        If (t = "1" Or t = "2" Or t = "3") AndAlso rec.Count > alen + 2 Then
+        If (t = "1" Or t = "2" Or t = "3") AndAlso good AndAlso rec.Count > alen + 2 Then
             Dim addr As Integer = 0
             For i As Integer = 1 To alen
                 addr = addr * 256 + rec(i)

@@ -1,0 +1,35 @@
+Imports LM_PCPS
+Imports System.Management
+
+''' <summary>
+''' The stand-ins for the hosts, through the program's own radio detection.
+''' </summary>
+Public Class StandInTests
+
+    <Fact>
+    Public Sub PluggingInConnectsAndUnpluggingUnlists()
+        Dim f As frmMain = LM_PCPS.My.MyProject.Forms.frmMain
+        f.Show()
+        f.DisableMenusNoComm()
+        Using radio As New StandInRadio("LM-700", 41)
+            CurrComPort = 0
+            ' What frmMain_Load starts: DetectUSB.FindPorts, then FoundUSB -> EnableMenus_wComm.
+            f.StartThread()
+            Dim until As Date = Now.AddSeconds(15)
+            While Not (f.lblComStatus.Text = "Connected" And f._menuRadio_0.Enabled And CurrComPort = 41) And Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
+            Assert.Equal("Connected", f.lblComStatus.Text)
+            Assert.True(f._menuRadio_0.Enabled)
+            Assert.Equal(41S, CurrComPort)
+            Assert.True(Comm.PingRadio())
+        End Using
+        Dim listed As Integer = 0
+        For Each o As ManagementObject In New ManagementObjectSearcher("Select * from Win32_USBControllerDevice").Get()
+            listed += 1
+        Next
+        Assert.Equal(0, listed)
+    End Sub
+
+End Class
