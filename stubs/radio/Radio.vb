@@ -13,6 +13,7 @@ Module Radio
     Const CRLF As String = vbCr & vbLf
     Const SlotSize As Integer = &H15000         'message slot n starts at (n-1)*SlotSize
     Const BlockSize As Integer = 3072           'bytes of one boot loader block
+    Const ArgWait As Integer = 10000            'ms to wait for each further byte of a command
 
     Dim Model As String = "LM-700"
     Dim MemFile As String = "radio.mem"
@@ -94,7 +95,7 @@ Module Radio
     Function ReadBytes(ByVal n As Integer) As Byte()
         Dim got As New List(Of Byte)
         While got.Count < n
-            Dim b As Integer = NextByte(2000)
+            Dim b As Integer = NextByte(ArgWait)
             If b < 0 Then Exit While
             got.Add(CByte(b))
         End While
@@ -111,7 +112,7 @@ Module Radio
     Function ReadLine() As String
         Dim s As New Text.StringBuilder
         Do
-            Dim b As Integer = NextByte(2000)
+            Dim b As Integer = NextByte(ArgWait)
             If b < 0 OrElse b = 10 Then Exit Do
             If b <> 13 Then s.Append(ChrW(b))
         Loop
