@@ -30,6 +30,8 @@ Public Class StandInTests
             listed += 1
         Next
         Assert.Equal(0, listed)
+        ' The program does not notice an unplug under Mono: leave it as one should have.
+        f.DisableMenusNoComm()
     End Sub
 
 End Class
