@@ -353,9 +353,9 @@ L0:
         Comm.SendChar("*61" & sender.AccessibleDescription, 24, 47, Echo)
         ByteBuffer = frmMain.SerialPort1.BytesToRead
         ' Reads all pending serial bytes into ByteBuffer2. ReDim to the count leaves one spare
-        ' element.
+        ' element. Under Mono a read of no bytes waits for one, so none pending reads nothing.
         ReDim ByteBuffer2(ByteBuffer)
-        frmMain.SerialPort1.Read(ByteBuffer2, 0, ByteBuffer)
+        If ByteBuffer > 0 Then frmMain.SerialPort1.Read(ByteBuffer2, 0, ByteBuffer)
         Call ResetStatusBar()
     End Sub
     Private Sub ModeSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbMic.Click, rbSnd.Click
