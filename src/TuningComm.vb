@@ -21,9 +21,9 @@ Module TuningComm
     Private AlignImage(&H3F) As Byte
 
     ''' <summary>
-    ''' Reads the alignment block and its factory copies from the radio and sets currAlignmentData
-    ''' (and the DTMF timings of RadioData.UserPrefs) from them ("*03": two hex digits a byte, CR LF).
-    ''' False when the reply is short.
+    ''' Reads the alignment block and its factory copies from the radio ("*03": two hex digits a
+    ''' byte, CR LF) and sets currAlignmentData (and the DTMF timings of RadioData.UserPrefs) from
+    ''' them. False when the reply is short.
     ''' </summary>
     Public Function ReadAlignmentData() As Boolean
         Dim n As Integer = AlignImage.Length
