@@ -149,8 +149,12 @@ Module Comm
         Return Right(New String("0"c, width) & Hex(value), width)
     End Function
 
+    ''' <summary>
+    ''' formattedHex that never cuts digits off: the "location" messages of the firmware upgrade
+    ''' give a whole block address with a width of 2.
+    ''' </summary>
     Public Function formattedHexint(ByVal value As Long, ByVal width As Integer) As String
-        Return formattedHex(value, width)
+        Return formattedHex(value, Math.Max(width, Len(Hex(value))))
     End Function
 
 #Region "Status bar of the main form"
