@@ -17,7 +17,7 @@ Public Class FirmwareTests
         f.Show()
         open_HEXFileDialog.FileName = hexFile
         AddHandler t.Tick, Sub()
-                               Dim fm As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x IsNot f)
+                               Dim fm As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal)
                                If fm Is Nothing Then Return
                                Dim txt = fm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                If txt IsNot Nothing Then seen.Add(fm.Text & "|" & txt.GetValue(fm)) : fm.Close() : Return
@@ -133,7 +133,7 @@ Public Class FirmwareTests
     <InlineData(46, "RLMVHFUHF_DMR", "Cannot Upgrade Firmware!|Cannot Upgrade Firmware!, wrong radio type or older hardware version")>
     Public Sub HeaderMustNameTheDmrBoardOfADmrRadio(type As Byte, radio As String, last As String)
         RadioType = type
-        Assert.Equal(last, UpgradeWithoutRadio(HexFile(radio, "V7.17", "020000040000FA")).Last())
+        Assert.Equal(last, UpgradeWithoutRadio(HexFile(radio, "V7.17", "020000040000")).Last())
     End Sub
 
     <Fact>
