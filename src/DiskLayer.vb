@@ -73,8 +73,7 @@ Module DiskLayer
             DestRadio.Future(index) = index + 50
         Next index
 
-        ' 301 bytes of outBuf, indexes 0 to 300, are stored.
-        For index = 0 To 300
+        For index = 0 To 1023
             DestRadio.Buf(index) = outBuf(index)
         Next index
 
@@ -126,6 +125,16 @@ Error_writeData:
             ' On cancel the function returns False with MyCancel set.
             MyCancel = True
         End If
+    End Function
+
+    ''' <summary>
+    ''' Opens an .rdf file as readRadioData does (False with MyCancel set on Cancel) and decodes
+    ''' its image into RadioData.
+    ''' </summary>
+    Public Function RecallRadioData() As Boolean
+        If Not readRadioData() Then Return False
+        InBuftoDMRData(RadioData, inbuf)
+        Return True
     End Function
 
     '================================================================================================================
