@@ -437,9 +437,9 @@ Module Globals
     ''' means 13 elements and VBFixedArray(1023) means 1024, because the bound is inclusive.
     ''' </summary>
     Public Structure Radio2DataType
-        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=10)> <VBFixedString(10)> Public FileID As String
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=10)> <VBFixedString(10)> Public FileID As String
         Public RadioType As Byte
-        <MarshalAs(UnmanagedType.ByValArray, SizeConst:=25)> <VBFixedString(25)> Public ModelName As String
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=25)> <VBFixedString(25)> Public ModelName As String
         Public fwrev As Single
         <VBFixedArray(12)> Public Future() As Byte
         Public BufLen As Short
