@@ -426,7 +426,8 @@ Module Comm
     End Sub
 
     ''' <summary>
-    ''' A text field of n bytes; it ends at the first 0 or &amp;HFF (blank memory) byte.
+    ''' A text field of n bytes, space-padded; it ends at the first 0 or &amp;HFF (blank memory)
+    ''' byte.
     ''' </summary>
     Private Function BufStr(ByVal buf() As Byte, ByVal At As Integer, ByVal n As Integer) As String
         BufStr = ""
@@ -434,14 +435,16 @@ Module Comm
             If buf(i) = 0 Or buf(i) = &HFF Then Exit For
             BufStr &= Chr(buf(i))
         Next
+        Return RTrim(BufStr)
     End Function
 
     ''' <summary>
-    ''' Stores text as n bytes at outBuf(At), cut to n or padded with 0.
+    ''' Stores text as n bytes at outBuf(At), cut to n or padded with spaces.
     ''' </summary>
     Private Sub PutStr(ByVal s As String, ByVal At As Integer, ByVal n As Integer)
+        s = Left(s & Space(n), n)
         For i As Integer = 0 To n - 1
-            outBuf(At + i) = If(i < Len(s), Asc(Mid(s, i + 1, 1)), 0)
+            outBuf(At + i) = Asc(s(i))
         Next
     End Sub
 

@@ -33,7 +33,7 @@ Public Class ReadProgramTests
         Assert.Equal(New Byte() {&HFE, &HFF, 0, 0, &HD4, &HFE}, outBuf.Skip(&HA).Take(6))
         Assert.Equal(New Byte() {&H56, &H34, &H12, 0}, outBuf.Skip(&H86).Take(4))
         Assert.Equal(New Byte() {&HFF, &HFF, &HFF, 0}, outBuf.Skip(&H126).Take(4))
-        Assert.Equal("1907abc", System.Text.Encoding.ASCII.GetString(outBuf, &H59, 7))
+        Assert.Equal("1907abc      ", System.Text.Encoding.ASCII.GetString(outBuf, &H59, 13))
 
         Dim r = NewRadio()
         Dim image = outBuf.ToArray()
