@@ -11,7 +11,7 @@ Partial Public Class frmMain
 
     Private Sub rtbDMRCustID_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rtbDMRCustID.Leave
         ' Trailing spaces are dropped before the ID is stored.
-        RadioData.UserPrefs.EECust = RTrim(rtbDMRCustID.Text)
+        RadioData.UserPrefs.EECust = RTrim(eventSender.Text)
 
     End Sub
     Private Function CommitDTMFData() As Boolean
