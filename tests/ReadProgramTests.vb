@@ -154,9 +154,9 @@ Public Class ReadProgramTests
             Read()
             Assert.True(f.pnlAnalogMain.Visible)
             Assert.Equal("STAND-IN RADIO", f.rtbAnalogCustID.Text)
-            Assert.Equal(CStr(radio.ReadConfig(&HD, 1)(0)), f.rtbMinimumRelayTime.Text)
+            Assert.Equal(CStr(radio.ReadConfig(&H10, 1)(0)), f.rtbDelayMessagePlayback.Text)
             f.rtbAnalogCustID.Text = "ANALOG"
-            f.rtbMinimumRelayTime.Text = "9"
+            f.rtbDelayMessagePlayback.Text = "6"
             f.chkRelayOp.Checked = True
             f.chkBatterySaverEn.Checked = True
             replies.Enqueue("")
@@ -164,7 +164,7 @@ Public Class ReadProgramTests
             Assert.Contains("Radio Programming Complete.", said.Single())
             Assert.Equal("ANALOG", Text(radio.ReadConfig(&H98, 15)))
             Assert.Equal(New Byte() {1, &H20}, radio.ReadConfig(0, 2).Select(Function(b) CByte(b And &H21)))
-            Assert.Equal(New Byte() {9}, radio.ReadConfig(&HD, 1))
+            Assert.Equal(New Byte() {6}, radio.ReadConfig(&H10, 1))
         End Using
     End Sub
 
