@@ -395,7 +395,7 @@ Module Comm
     ''' <summary>
     ''' The first n bytes of a hex reply ("0A1B...").
     ''' </summary>
-    Private Function HexToBytes(ByVal s As String, ByVal n As Integer) As Byte()
+    Public Function HexToBytes(ByVal s As String, ByVal n As Integer) As Byte()
         Dim b(n - 1) As Byte
         For i As Integer = 0 To n - 1
             b(i) = CByte("&H" & Mid(s, 2 * i + 1, 2))

@@ -29,9 +29,7 @@ Module TuningComm
         Dim n As Integer = AlignImage.Length
 
         If Not SendChar(cmd_Read & formattedHex(EE_RefFreq1, 4) & formattedHex(n, 2), 2 * n + 2, 3, Echo) Then Return False
-        For i As Integer = 0 To n - 1
-            AlignImage(i) = CByte("&H" & Mid(Echo, 2 * i + 1, 2))
-        Next
+        AlignImage = HexToBytes(Echo, n)
         MapAlignments(False)
         Return True
     End Function
