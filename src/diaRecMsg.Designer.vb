@@ -22,6 +22,8 @@ Partial Class diaRecMsg
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.LabelStatus = New System.Windows.Forms.Label
         Me.LabelStatus2 = New System.Windows.Forms.Label
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
@@ -54,6 +56,10 @@ Partial Class diaRecMsg
         Me.ProgressBar1.Style = System.Windows.Forms.ProgressBarStyle.Marquee
         Me.ProgressBar1.TabIndex = 2
         '
+        'Timer1
+        '
+        Me.Timer1.Interval = 100
+        '
         'diaRecMsg
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -76,5 +82,6 @@ Partial Class diaRecMsg
     Public WithEvents LabelStatus As System.Windows.Forms.Label
     Public WithEvents LabelStatus2 As System.Windows.Forms.Label
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
 End Class

@@ -18,13 +18,16 @@ Public Class diaRecMsg
         Me.Text = "Record " & sender.AccessibleName
         LabelStatus.Text = "Recording " & sender.AccessibleName
         LabelStatus2.Text = "Transmit the message to the radio now."
+        ' Timer1 starts the recording once the dialog shows, each time it is loaded.
+        Timer1.Enabled = True
         Me.ShowDialog()
         If InStr(Echo, "Record Finished", CompareMethod.Text) = 0 Then
             MsgBox(msgtext, , msgtitle)
         End If
     End Sub
 
-    Private Sub diaRecMsg_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
         Me.Refresh()
         TuningComm.SendCommandToRadio(cmd_RCD_Msg & Slot, 0, Echo, 6)
         Dim mStartTime As Double = DateAndTime.Timer
