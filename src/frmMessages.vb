@@ -8,11 +8,12 @@ Partial Public Class frmMessages
 
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
         ' The form is disposed even when saving fails, so an unsaved retry count is lost after the
-        ' message box.
+        ' message box. Closing disposes it (FormClosed): under Mono a dialog disposed inside its
+        ' own loop leaves the main form disabled.
         If CommitMessageFormData() = False Then
             MsgBox("Error saving form data...", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Form System Error")
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmMessages_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
