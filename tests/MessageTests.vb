@@ -192,9 +192,9 @@ Public Class MessageTests
             If filled Then Process_srec_for_AT25(S19(2 * &H15000, Air), "3")
             Dim shown As String = Nothing
             Dim t As Timer = OnTop("LMPCPS", Sub(d)
-                                                                 shown = CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
-                                                                 Press(d, "OK")
-                                                             End Sub)
+                                                 shown = CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                                                 Press(d, "OK")
+                                             End Sub)
             Click(Main.cmdMessage1Play)
             t.Dispose()
             Assert.Equal(If(filled, Nothing, "Message did not Play"), shown)
