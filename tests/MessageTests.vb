@@ -88,16 +88,18 @@ Public Class MessageTests
     End Sub
 
     ''' <summary>
-    ''' Writes data as an .S19 file of 32-byte S3 records from addr.
+    ''' Writes data as a new .S19 file of 32-byte S3 records from addr (the program leaves the
+    ''' files it reads open).
     ''' </summary>
     Private Shared Function S19(addr As Integer, data As Byte()) As String
+        Dim name As String = Path.GetTempFileName() & ".S19"
         Dim lines As New List(Of String) From {"S0030000FC"}
         For off As Integer = 0 To data.Length - 1 Step 32
             Dim rec As Byte() = {CByte(Math.Min(32, data.Length - off) + 5)}.Concat(BitConverter.GetBytes(addr + off).Reverse()).Concat(data.Skip(off).Take(32)).ToArray()
             lines.Add("S3" & BitConverter.ToString(rec).Replace("-", "") & (255 - (rec.Sum(Function(b) CInt(b)) And 255)).ToString("X2"))
         Next
-        File.WriteAllLines(Temp & ".S19", lines.Concat({"S70500000000FA"}))
-        Return Temp & ".S19"
+        File.WriteAllLines(name, lines.Concat({"S70500000000FA"}))
+        Return name
     End Function
 
     Private Shared Function Unhex(s As String) As Byte()
