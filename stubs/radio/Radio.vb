@@ -199,6 +199,7 @@ Module Radio
                     SaveMemory()
                     Send("OK" & CRLF)
                 Case "00", "04"
+                    If c = "00" Then SetState("mode", "00") : SetState("tx", "0")    'standby
                     Send("OK" & CRLF)
                 Case "06"
                     Send(If(Dmr, "47", "46") & State("bootrev") & CRLF)
@@ -264,16 +265,16 @@ Module Radio
     End Sub
 
     ''' <summary>
-    ''' Slot n (0: every slot that holds data) as S3 records of 16 bytes, then an S7 record.
+    ''' Slot n (0: every slot that holds data) as S3 records of 32 bytes (the records frmMessages.SetAddress rebases), then an S7 record.
     ''' </summary>
     Sub Dump(ByVal n As Integer)
         Dim s As New Text.StringBuilder
         For slot As Integer = If(n = 0, 1, n) To If(n = 0, 6, n)
-            For off As Integer = 0 To Slots(slot).Count - 1 Step 16
+            For off As Integer = 0 To Slots(slot).Count - 1 Step 32
                 Dim addr As Integer = (slot - 1) * SlotSize + off
                 Dim rec As New List(Of Byte)
-                rec.AddRange({CByte(Math.Min(16, Slots(slot).Count - off) + 5), CByte(addr >> 24), CByte((addr >> 16) And 255), CByte((addr >> 8) And 255), CByte(addr And 255)})
-                rec.AddRange(Slots(slot).Skip(off).Take(16))
+                rec.AddRange({CByte(Math.Min(32, Slots(slot).Count - off) + 5), CByte(addr >> 24), CByte((addr >> 16) And 255), CByte((addr >> 8) And 255), CByte(addr And 255)})
+                rec.AddRange(Slots(slot).Skip(off).Take(32))
                 s.Append("S3" & HexOf(rec) & Checksum(rec).ToString("X2") & CRLF)
             Next
         Next
