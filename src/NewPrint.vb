@@ -64,6 +64,9 @@ Module NewPrint
         ' Showing a preview needs a printer. The failure is reported to the user in a message box
         ' and not raised further.
         Try
+            ' Mono's preview puts its own controller on the document only when the document holds
+            ' no status-dialog controller (a print leaves one), and keeps it there afterwards.
+            PrintDocument1.PrintController = Nothing
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.Height = 900
             PrintPreviewDialog1.Width = 1100
@@ -82,6 +85,9 @@ Module NewPrint
     ''' </summary>
     Public Sub mfile_Print(ByVal sender As Object, ByVal e As EventArgs)
         Load_PBox()
+        ' Mono's print dialog wraps the document's controller, which a preview may have left as
+        ' its own, so printing starts from the standard one.
+        PrintDocument1.PrintController = New StandardPrintController
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
     End Sub
@@ -826,9 +832,13 @@ Module NewPrint
           AreaTopMargin, _
           PrintableWidth, _
           PrintableHeight)
+        ' Mono draws printed text in points however the page unit (hundredths of an inch) is set,
+        ' so on paper the page is scaled by 72/100 to the preview's layout. Mono clips the
+        ' rectangle in the page unit and then scales it again, hence NoClip.
+        If Not PrintDocument1.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         ' LineLimit keeps a partly visible last line off the page. MeasureString uses the same
         ' format, so chars counts only what DrawString really draws.
-        Dim textFormat As New StringFormat(StringFormatFlags.LineLimit)
+        Dim textFormat As New StringFormat(StringFormatFlags.LineLimit Or StringFormatFlags.NoClip)
         ' Mid counts from 1, so nChar + 1 is the first character not printed yet.
         e.Graphics.MeasureString(Mid(PBox.Text, nChar + 1), font, New SizeF(PrintableWidth, PrintableHeight), textFormat, chars, lines)
 
