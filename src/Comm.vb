@@ -249,6 +249,7 @@ Module Comm
             .EEDOMYR = Val(BufStr(buf, EE_DMR_EEDOMYR, 2))
             .EEDOMWK = Val(BufStr(buf, EE_DMR_EEDOMWK, 2))
         End With
+        HardLimits(Data.ReadOnlys)
         Data.Hidden.Password = BufStr(buf, EE_DMR_Password, 9)
 
     End Sub
@@ -365,6 +366,14 @@ Module Comm
         Next
         Data.Hidden.Password = BufStr(buf, EE_Password, 9)
         Data.Hidden.FINGER = BufStr(buf, EE_FINGER, 3)
+        ' The band limits are held in 10 kHz steps; RadioData keeps them in Hz, as for DMR.
+        With Data.ReadOnlys
+            .UHFRADFRQL = GetLE(buf, EE_UHFRADFRQL, 2) * 10000
+            .UHFRADFRQH = GetLE(buf, EE_UHFRADFRQH, 2) * 10000
+            .VHFRADFRQL = GetLE(buf, EE_VHFRADFRQL, 2) * 10000
+            .VHFRADFRQH = GetLE(buf, EE_VHFRADFRQH, 2) * 10000
+        End With
+        HardLimits(Data.ReadOnlys)
 
     End Sub
 
@@ -402,6 +411,17 @@ Module Comm
         Next
         Return b
     End Function
+
+    ''' <summary>
+    ''' The frequency dialogs bound a typed frequency by the *_Hard_* limits, held as the channel
+    ''' codes freqToStr shows (2.5 kHz steps on VHF, 6.25 kHz on UHF, from 47616): the band limits.
+    ''' </summary>
+    Private Sub HardLimits(ByRef r As t_ReadOnlys)
+        r.VHF_Hard_RADFRQL = r.VHFRADFRQL \ 2500 - 47616
+        r.VHF_Hard_RADFRQH = r.VHFRADFRQH \ 2500 - 47616
+        r.UHF_Hard_RADFRQL = r.UHFRADFRQL \ 6250 - 47616
+        r.UHF_Hard_RADFRQH = r.UHFRADFRQH \ 6250 - 47616
+    End Sub
 
     ''' <summary>
     ''' An n-byte value at buf(At), low byte first.

@@ -261,6 +261,8 @@ ldErr:
     End Function
 
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
+        ' Closed, not disposed, here: Mono enables the main form again only as a dialog closes;
+        ' the FormClosed handler disposes it.
         msgtitle = "Form System Error"
         Select Case CheckConvData()
             Case False
@@ -269,15 +271,15 @@ ldErr:
                 ' correction.
                 ans = MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle)
                 If ans = MsgBoxResult.Cancel Then
-                    Dispose()
+                    Close()
                 End If
             Case True
-                ' RadioData is replaced only when the commit succeeds, but the form is disposed
+                ' RadioData is replaced only when the commit succeeds, but the form is closed
                 ' either way.
                 If CommitConvData() Then
                     RadioData = Temp_RadioData
                 End If
-                Dispose()
+                Close()
         End Select
     End Sub
 

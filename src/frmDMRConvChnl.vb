@@ -234,15 +234,17 @@ LoadDMRDataError:
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
         Dim Answer As Short
 
+        ' Closed, not disposed, here: Mono enables the main form again only as a dialog closes;
+        ' the FormClosed handler disposes it.
         msgtitle = "Form System Error"
         ' Changes reach RadioData only through CommitConvData after the check passes. Cancel
         ' closes the dialog without committing, and OK on the message keeps it open.
         If Not CheckConvData() Then
             Answer = MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle)
-            If Answer = MsgBoxResult.Cancel Then Dispose()
+            If Answer = MsgBoxResult.Cancel Then Close()
         Else
             CommitConvData()
-            Dispose()
+            Close()
         End If
     End Sub
 

@@ -53,8 +53,10 @@ err:
         If CommitROHData() = False Then
             MsgBox("Error saving form data...", vbCritical, "Form System Error")
         End If
+        ' Closed, not disposed, here: Mono enables the main form again only as a dialog closes;
+        ' the FormClosed handler disposes it.
         ' The form closes whether or not the save worked, so unsaved edits are dropped.
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub frmReadOnlyHidden_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
