@@ -354,7 +354,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmbType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmbType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbDMRType.SelectedIndexChanged
         'Triggered when the user selects a model in cmbDMRType
         Dim RadioIndex As Short
 

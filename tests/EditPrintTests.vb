@@ -136,18 +136,20 @@ Public Class EditPrintTests
 
     <Fact>
     Public Sub RadioIdShowsTheRadiosMemoryAndItsPasswordIsProgrammed()
+        ' the model box as the program starts: an LM-600 read before leaves it at the LM-700's place
+        f.cmbDMRType.SelectedIndex = f.cmbDMRType.Items.Count - 1
         Using radio As New StandInRadio("LM-700", 73)
             Read()
             Dim shown = ""
             answers.Enqueue(Sub(d)
-                                shown = String.Join("|", {"lblCaseSernNum", "lblPCBSernNum", "lblEEDOM", "lblUHFMaxFreq", "lblVHFMinFreq"}.Select(Function(n) Find(d, n).Text))
+                                shown = String.Join("|", {"lblModel", "lblCaseSernNum", "lblPCBSernNum", "lblEEDOM", "lblUHFMaxFreq", "lblVHFMinFreq"}.Select(Function(n) Find(d, n).Text))
                                 Find(d, "rtbPw").Text = "NEWPW"
                                 Click(d, "cmdDone")
                             End Sub)
             f.mEdit_Click(f.mRadioID, EventArgs.Empty)
             Assert.True(f.Enabled)
             Program()
-            Assert.Equal("Case Serial Number:  LM70000001|Board Serial Number:  DB00000001|Date of Manufacture:  2024 week 15|UHF Maximum Frequency:  470 MHz|VHF Minimum Frequency:  136 MHz", shown)
+            Assert.Equal("Model:  LM-700DMR Loudmouth Wireless PA speaker|Case Serial Number:  LM70000001|Board Serial Number:  DB00000001|Date of Manufacture:  2024 week 15|UHF Maximum Frequency:  470 MHz|VHF Minimum Frequency:  136 MHz", shown)
             Assert.Equal("NEWPW    ", Text.Encoding.ASCII.GetString(radio.ReadConfig(&H5D, 9)))
         End Using
     End Sub
