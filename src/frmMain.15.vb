@@ -286,7 +286,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmdSensorClosedPlay_Click(sender As System.Object, e As System.EventArgs) Handles cmdSensorClosedPlay.Click
+    Private Sub cmdSensorClosedPlay_Click(sender As System.Object, e As System.EventArgs) Handles cmdSensorClosedPlay.Click, cmdPlaySensorOnMsg.Click
         HideStatusBar()
         UpdateStatusBarText("Playing Message. Please Wait.", "")
 
@@ -312,7 +312,7 @@ Partial Public Class frmMain
 
 	End Sub
 
-	Private Sub cmdSensorOpenedPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSensorOpenedPlay.Click
+	Private Sub cmdSensorOpenedPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSensorOpenedPlay.Click, cmdPlaySensorOffMsg.Click
 		HideStatusBar()
 		UpdateStatusBarText("Playing Message. Please Wait.", "")
 
@@ -559,6 +559,8 @@ Partial Public Class frmMain
 
 
 	Private Sub cmdRecSensorMsg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRecSensorOffMsg.Click, cmdRecSensorOnMsg.Click
+		msgtext = "No message was programmed."
+		msgtitle = "NO MESSAGE PROGRAMMED!"
 		diaRecMsg.LoadForm(sender)
 		Me.Cursor = Cursors.Default
 	End Sub

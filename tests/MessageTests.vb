@@ -142,15 +142,20 @@ Public Class MessageTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub RecordWithoutSignalShowsTheCallersMessage()
+    ''' <summary>
+    ''' In Edit > Messages, and with the analog panel's Record button.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub RecordWithoutSignalShowsTheCallersMessage(analog As Boolean)
         Using radio As StandInRadio = Plug()
             Dim title As String = ""
             OnTop("NO MESSAGE PROGRAMMED!", Sub(d)
                                                 title = d.Text
                                                 Press(d, "OK")
                                             End Sub)
-            Messages(Sub(m) m.cmdSenseClosedRec.PerformClick())
+            If analog Then Click(Main.cmdRecSensorOnMsg) Else Messages(Sub(m) m.cmdSenseClosedRec.PerformClick())
             Assert.Equal("NO MESSAGE PROGRAMMED!", title)
             Assert.Empty(Slot(radio, 1))
         End Using
@@ -217,12 +222,16 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Public Sub AnalogRecordButtonsRecordTheirSlots()
+    Public Sub AnalogRecordAndPlayButtonsUseTheirSlots()
         Using radio As StandInRadio = Plug(signal:=True)
             Click(Main.cmdRecSensorOnMsg)
             Click(Main.cmdRecSensorOffMsg)
             Assert.Equal(Air, Slot(radio, 1))
             Assert.Equal(Air, Slot(radio, 2))
+            Click(Main.cmdPlaySensorOnMsg)
+            Assert.Contains("Playing message 1", Echo)
+            Click(Main.cmdPlaySensorOffMsg)
+            Assert.Contains("Playing message 2", Echo)
         End Using
     End Sub
 
