@@ -7,7 +7,6 @@
  * Build: gcc -shared -fPIC -o winshell/libuser32.so winshell.c, and again as libshell32.so */
 #include <limits.h>
 #include <stdio.h>
-#include <string.h>
 #include <sys/wait.h>
 #include <unistd.h>
 
