@@ -30,7 +30,7 @@ Public Class DetectUSB
 
     Private Function FindPorts2() As Boolean
 
-        Dim SearchPrompt As ManagementObjectSearcher = New ManagementObjectSearcher( _
+        Using SearchPrompt As ManagementObjectSearcher = New ManagementObjectSearcher( _
          "Select * from Win32_USBControllerDevice")
 
         FindPorts2 = False
@@ -39,7 +39,7 @@ Public Class DetectUSB
 
         Try
 
-            Dim Collection As ManagementObjectCollection = SearchPrompt.Get()
+            Using Collection As ManagementObjectCollection = SearchPrompt.Get()
             Dim ManObj As ManagementObject
 
             For Each ManObj In Collection
@@ -56,9 +56,9 @@ Public Class DetectUSB
 
                 If InStr(usbstring, "FTDIBUS", CompareMethod.Text) Then
 
-                    Dim SearchPrompt2 As ManagementObjectSearcher = New ManagementObjectSearcher( _
+                    Using SearchPrompt2 As ManagementObjectSearcher = New ManagementObjectSearcher( _
                       "Select * From Win32_PnPEntity Where DeviceID = '" & usbstring.Replace("'", "\'") & "'")
-                    Dim Collection2 = SearchPrompt2.Get()
+                    Using Collection2 As ManagementObjectCollection = SearchPrompt2.Get()
                     Dim ManObj2 As ManagementObject
 
                     For Each ManObj2 In Collection2
@@ -84,8 +84,11 @@ Public Class DetectUSB
                         End If
 
                     Next
+                    End Using
+                    End Using
                 End If
             Next
+            End Using
             ' When a WMI error lands in the Catch, this line is not reached, Searching4Com stays
             ' True and the function returns False.
             Searching4Com = False 'Were no longer connecting
@@ -95,6 +98,7 @@ Public Class DetectUSB
             'An error occurred querying the WMI: The most probable cause is the WMI service is not running.
 
         End Try
+        End Using
 
 
 FindPortExit:

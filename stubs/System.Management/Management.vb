@@ -15,6 +15,7 @@ Namespace System.Management
     ''' '...'" (the registered device of that ID, with DeviceID and Name).
     ''' </summary>
     Public Class ManagementObjectSearcher
+        Implements IDisposable
 
         Private ReadOnly query As String
 
@@ -49,9 +50,14 @@ Namespace System.Management
             Return New ManagementObjectCollection(found)
         End Function
 
+        Public Sub Dispose() Implements IDisposable.Dispose
+            ' Nothing is held open: the devices are read when the query runs.
+        End Sub
+
     End Class
 
     Public Class ManagementObjectCollection
+        Implements IDisposable
 
         Private ReadOnly items As ArrayList
 
@@ -62,6 +68,9 @@ Namespace System.Management
         Public Function GetEnumerator() As ManagementObjectEnumerator
             Return New ManagementObjectEnumerator(items.GetEnumerator())
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         ''' <summary>
         ''' For Each disposes it through IDisposable, which the compiled program calls unchecked.
