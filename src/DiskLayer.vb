@@ -86,6 +86,7 @@ Module DiskLayer
         Return True
 
 Error_writeData:
+        FileClose(fileNum)
         writeData = False
         Exit Function
 
@@ -346,6 +347,7 @@ Public Function SaveAudioFile() As Boolean
     FilePut(AudioFilenum, AudioData)    'save Audio Data to the file we just open to save it to.
 
     FileClose(AudioFilenum)
+    SaveAudioFile = True
 
 ExitSave:
 End Function
@@ -448,6 +450,7 @@ Public Function GetAudioFile(sender As Object, AudioFilename As String) As Boole
 
 ' Every failed check jumps here, leaving the result False.
 GetAudioFileError:
+    theline.Close()
 End Function
 
 End Module
