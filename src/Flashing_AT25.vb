@@ -55,6 +55,7 @@ Module Flashing_AT25
                 cnt = cnt + 1
             Loop
         End If
+        SREC_string.Close()
 
         i = 0
         SREC_string = My.Computer.FileSystem.OpenTextFileReader(Filename)
@@ -77,6 +78,7 @@ Module Flashing_AT25
                 i = i + 1
             Loop
         End If
+        SREC_string.Close()
         ' A description of "0" expects a 42-byte reply, anything else an 18-byte one, within about
         ' one second.
         If AccessibleDes = "0" Then
@@ -152,6 +154,7 @@ Module Flashing_AT25
         Do
             count = (frmMain.SerialPort1.BytesToRead)               'bytes array that gets read
             ReDim InByte(count)
+            frmMain.SerialPort1.Read(InByte, 0, count)
             Echo = Chr(InByte(0))
             For j = 1 To count
                 Echo = Echo & Chr(InByte(j))
