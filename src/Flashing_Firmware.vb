@@ -101,6 +101,7 @@ Module Flashing_Firmware
                 ckbyte = ckbyte And 255
                 If ckbyte <> 0 Then
                     MsgBox("Failed Checksum at line =" & Str(liner) & ". Address =0x" & Hex(tadd))
+                    file.Close()
                     Exit Function
                 End If
             ElseIf Mid(datx, 1, 2) = "S3" Then
@@ -136,6 +137,7 @@ Module Flashing_Firmware
 
                 If ckbyte <> 0 Then
                     MsgBox("Failed Checksum at line =" & Str(liner) & ". Address =0x" & Hex(tadd))
+                    file.Close()
                     Exit Function
                 End If
             End If
@@ -636,6 +638,8 @@ Module Flashing_Firmware
                 MsgBox("Failed to program sector 0x" & Right("00000000" & Hex(address), 8))
                 address = address - (&H100 * 4)
                 failureCnt = failureCnt + 1
+                FileClose(3)
+                FileClose(33)
                 Exit Function
             Else
                 failureCnt = 0
@@ -1087,7 +1091,7 @@ tryagain:
                     ResetStatusBar()
                     SendCommandToRadio("9", 0, Echo, 6)
                     MsgBox("Radio Firmware Update Complete. Radio has been turned off.", MsgBoxStyle.OkOnly, "Firmware Update")
-                    Exit Function
+                    Return True
                 End If
 
             End If
@@ -1133,7 +1137,7 @@ tryagain:
         SendCommandToRadio("*06", 6, Echo, 6)        'Read DSP version.
         rtype = Val(Mid(Echo, 1, 2))
         Rev = Val(CStr(rtype) & "." & Mid(Echo, 3, 2))
-        ifirmwareRev = Val(Mid(CStr(Rev), InStr(CStr(Rev), ".") + 1, 2))
+        ifirmwareRev = Val(Mid(Echo, 3, 2))
         ' A revision number of 7 is treated as 17 in every later comparison.
         If ifirmwareRev = 7 Then
             ifirmwareRev = 17
@@ -1776,7 +1780,7 @@ Restore_Tuning_File:
         frmMain.Cursor = Cursors.Default
 
         'to add in new boot and firmware 7.00
-        If (bootRev = 6) And (fileRev > 15) Then
+        If (bootRev = 6) And (fileRev > 16) Then
             ' After a new image is written under boot version 6, the radio is pinged again. It
             ' should now answer as version 7; otherwise the user must power-cycle it.
             System.Threading.Thread.Sleep(500)
