@@ -88,7 +88,7 @@ Module Globals
     Public Const stDmrChArray1_u16PreAnnToneFreq As Integer = &HAC
     Public Const stDmrChArray1_u8Relay As Integer = &HAE
     Public Const stDmrChArray1_u8Spare0 As Integer = &HAF
-    Public Const stDmrChArray1_u16Spare1 As Integer = &HA0            'not used in decription file, may eliminate the spare1 any where..
+    Public Const stDmrChArray1_u16Spare1 As Integer = &HB0            'not used in decription file, may eliminate the spare1 any where..
     Public Const stDmrChArray2_u16RxSqMode As Integer = &HB2
     Public Const stDmrChArray2_u16CcRx As Integer = &HB4
     Public Const stDmrChArray2_u16Replay As Integer = &HB6
@@ -1023,7 +1023,7 @@ Module Globals
                             End If
                         Else
                             If temp2 < 0 Then
-                                If Math.Abs(temp2) < Math.Abs(temp2) Then
+                                If Math.Abs(temp2) < Math.Abs(temp1) Then
                                     SearchResult = i
                                     temp1 = temp2
                                 End If
