@@ -286,7 +286,6 @@ Partial Class Hold
         '
         'gbCallTone
         '
-        Me.gbCallTone.Controls.Add(Me.rbSendCallToneOn)
         Me.gbCallTone.Controls.Add(Me.pnlCallToneDuration)
         Me.gbCallTone.Controls.Add(Me.tlpCallTone)
         Me.gbCallTone.ForeColor = System.Drawing.SystemColors.ControlText
@@ -350,6 +349,7 @@ Partial Class Hold
         Me.tlpCallTone.Controls.Add(Me.rbSendCallToneLow, 2, 0)
         Me.tlpCallTone.Controls.Add(Me.rbSendCallToneDis, 0, 0)
         Me.tlpCallTone.Controls.Add(Me.rbSendCallToneHigh, 1, 0)
+        Me.tlpCallTone.Controls.Add(Me.rbSendCallToneOn, 3, 0)
         Me.tlpCallTone.Location = New System.Drawing.Point(5, 11)
         Me.tlpCallTone.Name = "tlpCallTone"
         Me.tlpCallTone.RowCount = 1
