@@ -405,7 +405,7 @@ Module NewPrint
         ' that printed no enable line.
         If RadioData.DMRPrefs.RxSqMode(3) <> 4 Then
             If IsNumeric(frmMain.cbMessage1PATime.Text) Then
-                FreqStr = frmMain.lblMessage1PA.Text & Space(30 - Len(frmMain.lblMessage1PA.Text)) & frmMain.cbMessage1PATime.Text & " " & frmMain.lblSenseOpenedPA_UOM.Text
+                FreqStr = frmMain.lblMessage1PA.Text & Space(30 - Len(frmMain.lblMessage1PA.Text)) & frmMain.cbMessage1PATime.Text & " " & frmMain.lblMessage1PA_UOM.Text
             Else
                 FreqStr = frmMain.lblMessage1PA.Text & Space(30 - Len(frmMain.lblMessage1PA.Text)) & frmMain.cbMessage1PATime.Text
             End If
@@ -843,6 +843,8 @@ Module NewPrint
         e.Graphics.MeasureString(Mid(PBox.Text, nChar + 1), font, New SizeF(PrintableWidth, PrintableHeight), textFormat, chars, lines)
 
         e.Graphics.DrawString(Mid(PBox.Text, nChar + 1), font, color, printingRectangle, textFormat)
+        textFormat.Dispose()
+        font.Dispose()
         nChar = nChar + chars
         ' Resetting nChar after the last page lets the same document be previewed and then printed
         ' without starting partway through.
@@ -891,7 +893,7 @@ Module NewPrint
         PBox.AppendText(data.EncodeANI & vbCrLf)
         FreqStr = Space(2) & "BANDWIDTH:" & Space(30 - Len(Space(2) & "BANDWIDTH:")) & data.NarrowMode
         PBox.AppendText(FreqStr + vbCrLf)
-        FreqStr = (Space(2) & "COMPANDING:") & Space(30 - Len(Space(2) & "COMPANDING:")) & IIf((RadioData.ChanStruct(0, 8) And &H2) <> 0, "YES", "NO")
+        FreqStr = (Space(2) & "COMPANDING:") & Space(30 - Len(Space(2) & "COMPANDING:")) & IIf(data.TXCompanding <> 0, "YES", "NO")
         PBox.AppendText(FreqStr & vbCrLf)
         ' SqTight is stored with an offset of 2. A stored 0 to 7 prints as -2 to 5.
         FreqStr = Space(2) & "SQUELCH TIGHTENER:" & Space(30 - Len(Space(2) & "SQUELCH TIGHTENER:")) & CStr(data.SqTight - 2)
