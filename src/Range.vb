@@ -103,7 +103,7 @@ Module Range
                 thisMin = Types.RadioData.ReadOnlys.UHFRADFRQL / 1000000
             End If
 
-            If field.Text > thisMax Or field.Text < thisMin Then
+            If field.Text <> "0" AndAlso (field.Text > thisMax Or field.Text < thisMin) Then
                 field.ForeColor = Color.Red
                 If VHFmodel And field.Text < 130 Then
                     MsgBox("Frequency entered is less than the minimal limit of 130.000 MHz.", MsgBoxStyle.Exclamation, "Warning!")
@@ -160,6 +160,8 @@ Module Range
         ' Zero is accepted even when it is below thisMin.
         If field.Text = "0" Then
             CompareMinMax = True
+        ElseIf Not IsNumeric(field.Text) Then
+            CompareMinMax = False
         ElseIf field.Text > thisMax Then
             field.ForeColor = Color.Red ' highlight error
             MsgBox("Value must be between " & thisMin & " and " & thisMax, MsgBoxStyle.Exclamation, "Out of Range!")
@@ -225,7 +227,7 @@ Module Range
     Function CompareMinMax2(ByRef field As RichTextBox) As Boolean
         ParseFieldMinMax(CStr(field.Tag))
 
-        If field.Text > thisMax Or field.Text < thisMin Then
+        If field.Text <> "" AndAlso (field.Text > thisMax Or field.Text < thisMin) Then
             field.Text = thisMin
         End If
         CompareMinMax2 = True
@@ -362,6 +364,7 @@ Module Range
         padFreq = inFreq
         If length = 3 Then
             padFreq = padFreq & "."
+            length = length + 1
         End If
         ' Trailing zeros fill out the rest, so "147.1" becomes "147.1000".
         padFreq = padFreq & StrDup(8 - length, "0")
