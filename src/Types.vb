@@ -264,6 +264,7 @@ Module Types
                 ANIList(ListEntry).Initialize()
             Next
             ReDim PrimaryInfo(10)
+            ReDim PQCinfo(10)
             ReDim EncodeTableNumber(10)
             ReDim NXDNPrefs.CallType(10)
             ReDim NXDNPrefs.SQType(10)
@@ -500,7 +501,7 @@ Module Types
         Dim s As String
 
         n = 0
-        s = "0123456789ABCD"
+        s = "0123456789ABCDEF"
         ' Only characters found in s count as digits, compared case-insensitively. An empty string
         ' returns 0.
         For i = 1 To Len(hexn)
