@@ -120,9 +120,11 @@ Partial Friend Class frmAnalogConvChan
             Temp_RadioData.ChanStruct(SP, 3) = Temp_RadioData.ChanStruct(SP, 1)
         Else
             ' A manual frequency goes into bytes 0 and 1, high byte first; 0x1A2B gives 0x1A then
-            ' 0x2B. Bytes 2 and 3 are left as they were.
+            ' 0x2B. Bytes 2 and 3 get the same values.
             Temp_RadioData.ChanStruct(SP, 0) = CByte(Fix(strToFreq(rtbRxFreq.Text) / 256) And 255)
             Temp_RadioData.ChanStruct(SP, 1) = CByte(strToFreq(rtbRxFreq.Text) And 255)
+            Temp_RadioData.ChanStruct(SP, 2) = Temp_RadioData.ChanStruct(SP, 0) 'same for tx/rx
+            Temp_RadioData.ChanStruct(SP, 3) = Temp_RadioData.ChanStruct(SP, 1)
 
 
         End If
