@@ -42,7 +42,7 @@ Partial Class frmAnalogConvChan
                 ' called here before the text is read.
                 Call rtb_Leave(rtbDecodeAllCallTone, New System.EventArgs())
             End If
-            If Val(rtbDecodeAllCallTone.Text) <> 0 Or rtbDecodeAllCallTone.Text <> "" Then
+            If Val(rtbDecodeAllCallTone.Text) <> 0 And rtbDecodeAllCallTone.Text <> "" Then
                 ' Stores 3000000 divided by the tone, rounded by CInt. For example, 1500 gives
                 ' 2000 and 1024 gives 2929.6875, which rounds to 2930. A blank box leaves ToneAll
                 ' unchanged.
@@ -73,7 +73,7 @@ Partial Class frmAnalogConvChan
             If rtbDecode1stTone.Focused Then
                 Call rtb_Leave(rtbDecode1stTone, New System.EventArgs)
             End If
-            If Val(rtbDecode1stTone.Text) <> 0 Or rtbDecode1stTone.Text <> "" Then
+            If Val(rtbDecode1stTone.Text) <> 0 And rtbDecode1stTone.Text <> "" Then
                 ' Uses the same 3000000 / tone scaling as All Call. For example, 750 gives 4000.
                 Temp_RadioData.PrimaryInfo(SP).Tone1 = 3000000 / rtbDecode1stTone.Text
             End If
@@ -100,7 +100,7 @@ Partial Class frmAnalogConvChan
             If rtbDecode2ndTone.Focused Then
                 Call rtb_Leave(rtbDecode2ndTone, New System.EventArgs)
             End If
-            If Val(rtbDecode2ndTone.Text) <> 0 Or rtbDecode2ndTone.Text <> "" Then
+            If Val(rtbDecode2ndTone.Text) <> 0 And rtbDecode2ndTone.Text <> "" Then
                 Temp_RadioData.PrimaryInfo(SP).Tone2 = 3000000 / rtbDecode2ndTone.Text
             End If
 
@@ -323,7 +323,7 @@ Partial Class frmAnalogConvChan
                 Else
                     Temp_RadioData.ANIList(SP).DTMF_All_NumDigits = Len(rtbAllCall.Text)
                     For i = 0 To Len(rtbAllCall.Text) - 1         'done once for each digit in the ID string
-                        Temp_RadioData.ANIList(SP).DTMF_All_Data(i) = InStr("0123456789ABCD*#", Mid$(rtbAllCall.Text, i + 1, 1), vbTextCompare) - 1
+                        Temp_RadioData.ANIList(SP).DTMF_All_Data(i) = hex2num(Mid$(rtbAllCall.Text, i + 1, 1))
                     Next i
                     Temp_RadioData.PrimaryInfo(SP).AllCall = True               'if only committing data for AllCall
                 End If
