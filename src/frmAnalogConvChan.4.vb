@@ -229,7 +229,7 @@ Partial Friend Class frmAnalogConvChan
                 fw_table1 = ""
                 If (chkAllCall.Checked) Then
                     For I = 0 To Temp_RadioData.ANIList(SP).DTMF_All_NumDigits - 1
-                        fw_table1 = fw_table1 & Mid("0123456789ABCD*#", Temp_RadioData.ANIList(SP).DTMF_All_Data(I) + 1, 1)
+                        fw_table1 = fw_table1 & Hex(Temp_RadioData.ANIList(SP).DTMF_All_Data(I))
                     Next I
                     rtbAllCall.Text = fw_table1
                     rtbAllCall.SelectionAlignment = HorizontalAlignment.Center
@@ -239,7 +239,7 @@ Partial Friend Class frmAnalogConvChan
                 If (chkGroupCall.Checked) Then
 
                     For I = 0 To (Temp_RadioData.ANIList(SP).DTMF_Group_NumDigits - 1)
-                        fw_table1 = fw_table1 & Mid("0123456789ABCD*#", Temp_RadioData.ANIList(SP).DTMF_Group_Data(I) + 1, 1)
+                        fw_table1 = fw_table1 & Hex(Temp_RadioData.ANIList(SP).DTMF_Group_Data(I))
                     Next I
                     rtbGrpCall.Text = fw_table1
                     rtbGrpCall.SelectionAlignment = HorizontalAlignment.Center
