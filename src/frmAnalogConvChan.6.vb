@@ -35,8 +35,12 @@ Partial Class frmAnalogConvChan
             Case Is = "rtbDecode1stDur", "rtbDecode2ndDur", "rtbDecode1stDur", "rtbDecode2ndDur", "rtbDecodeAllCallDur"
                 ' x is an Integer, so the duration is snapped to the nearest 1/32 and shown to two
                 ' decimals, e.g. 0.3 becomes 9.6, then 10, then 0.3125, shown as 0.31.
-                x = CDbl(sender.Text) * 32
-                sender.Text = CStr(Math.Round(x / 32, 2))
+                Try
+                    x = CDbl(sender.Text) * 32
+                    sender.Text = CStr(Math.Round(x / 32, 2))
+                Catch ex As InvalidCastException
+                    sender.Text = OldValue
+                End Try
                 ' The min/max check runs only for boxes with a non-empty Tag; a failure restores
                 ' the last accepted value.
                 If sender.tag <> "" Then
@@ -50,7 +54,11 @@ Partial Class frmAnalogConvChan
                 Exit Select
             Case Is = "rtbDecode1stTone", "rtbDecode2ndTone", "rtbDecodeAllCallTone", "rtbEncode1stTone", "rtbEncode1stTone", "rtbEncode2ndTone"
                 If sender.text <> "" Then
-                    If Val(sender.Text = 0) <> 0 Then sender.Text = ""
+                    Try
+                        If Val(sender.Text = 0) <> 0 Then sender.Text = ""
+                    Catch ex As InvalidCastException
+                        sender.Text = OldValue
+                    End Try
                 End If
                 Select Case sender.text
                     Case Is = "0", Is = "", Is = vbLf
@@ -58,8 +66,12 @@ Partial Class frmAnalogConvChan
                     Case Else
                         ' The tone is carried as 3,000,000 divided by the frequency, held as an
                         ' Integer, e.g. 1200 gives 2500.
-                        x = 3000000 / CDbl(sender.Text)
-                        sender.Text = frmMain.Conv2ToneFreq(x)
+                        Try
+                            x = 3000000 / CDbl(sender.Text)
+                            sender.Text = frmMain.Conv2ToneFreq(x)
+                        Catch ex As InvalidCastException
+                            sender.Text = OldValue
+                        End Try
                         If sender.tag <> "" Then
                             If CompareMinMaxRTB(sender) = True Then
                                 OldValue = sender.text
