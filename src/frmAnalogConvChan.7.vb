@@ -24,14 +24,14 @@ Partial Friend Class frmAnalogConvChan
 
             ' Durations are held in 1/32 steps, so 64 shows as 2 and 48 shows as 1.5.
             strTemp = CStr(Temp_RadioData.PrimaryInfo(SP).Duration1 / 32)
-            If strTemp > "7.96" Then
+            If CDbl(strTemp) > 7.96 Then
                 rtbDecode1stDur.Text = "8"
             Else
                 rtbDecode1stDur.Text = CStr(Math.Round(Temp_RadioData.PrimaryInfo(SP).Duration1 / 32, 2))
                 CompareMinMax2(rtbDecode1stDur)
             End If
             strTemp = CStr(Temp_RadioData.PrimaryInfo(SP).Duration2 / 32)
-            If strTemp > "7.96" Then
+            If CDbl(strTemp) > 7.96 Then
                 rtbDecode2ndDur.Text = "8"
             Else
                 rtbDecode2ndDur.Text = CStr(Math.Round(Temp_RadioData.PrimaryInfo(SP).Duration2 / 32, 2))
