@@ -97,7 +97,7 @@ Friend Class frmDMRConvChnl
         Exit Function
 DataError:
         CheckConvData = False
-        Resume Next
+        Exit Function
 
     End Function
 
@@ -105,10 +105,10 @@ DataError:
         On Error GoTo Data_Error
         SP = 0
         If cmbRxFrqTable.SelectedIndex = 0 Then
-            RadioData.DMRPrefs.FreqId = 0
             ' A custom frequency is saved in hertz with FreqId 0 as its marker. Example:
             ' 151.250000 MHz is stored as 151250000.
             RadioData.DMRPrefs.CustomFreq = CDbl(rtbRxFreq.Text) * 1000000
+            RadioData.DMRPrefs.FreqId = 0
         ElseIf cmbRxFrqTable.SelectedIndex > 0 And cmbRxFrqTable.SelectedIndex < 255 Then
             ' The band codes 2, 4, 5 and 6 map to table selections 0 to 3. They must match the
             ' Select Case in LoadDMRData.
@@ -148,7 +148,7 @@ DataError:
         Exit Function
 Data_Error:
         CommitConvData = False
-        Resume Next
+        Exit Function
     End Function
 
     Public Function LoadDMRData() As Boolean
@@ -407,6 +407,7 @@ LoadDMRDataError:
                 cmbRxFrqTable.Enabled = False
             End If
             EnterFreq(e, rtbRxFreq)
+            KeyAscii = Asc(e.KeyChar)
             ' Enter is swallowed so the box never holds a line break.
             If KeyAscii = 13 Then KeyAscii = 0
             e.KeyChar = Chr(KeyAscii)
