@@ -114,6 +114,9 @@ Partial Public Class frmMain
                 rtbMessage1UnitID.Text = CStr(0)
             End If
             Types.RadioData.DMRPrefs.UnitID(3) = CInt(rtbMessage1UnitID.Text)
+            If rtbMessage1GroupID.Text = "" Then
+                rtbMessage1GroupID.Text = CStr(0)
+            End If
             If rtbMessage1GroupID.Text = "All Call" Then
                 Types.RadioData.DMRPrefs.GroupID(3) = 16777215
             Else
@@ -135,6 +138,9 @@ Partial Public Class frmMain
                 rtbMessage2UnitID.Text = CStr(0)
             End If
             Types.RadioData.DMRPrefs.UnitID(4) = CInt(rtbMessage2UnitID.Text)
+            If rtbMessage2GroupID.Text = "" Then
+                rtbMessage2GroupID.Text = CStr(0)
+            End If
             If rtbMessage2GroupID.Text = "All Call" Then
                 Types.RadioData.DMRPrefs.GroupID(4) = 16777215
             Else
@@ -156,6 +162,9 @@ Partial Public Class frmMain
                 rtbMessage3UnitID.Text = CStr(0)
             End If
             Types.RadioData.DMRPrefs.UnitID(5) = CInt(rtbMessage3UnitID.Text)
+            If rtbMessage3GroupID.Text = "" Then
+                rtbMessage3GroupID.Text = CStr(0)
+            End If
             If rtbMessage3GroupID.Text = "All Call" Then
                 Types.RadioData.DMRPrefs.GroupID(5) = 16777215
             Else
@@ -177,6 +186,9 @@ Partial Public Class frmMain
                 rtbMessage4UnitID.Text = CStr(0)
             End If
             Types.RadioData.DMRPrefs.UnitID(6) = CInt(rtbMessage4UnitID.Text)
+            If rtbMessage4GroupID.Text = "" Then
+                rtbMessage4GroupID.Text = CStr(0)
+            End If
             If rtbMessage4GroupID.Text = "All Call" Then
                 Types.RadioData.DMRPrefs.GroupID(6) = 16777215
             Else
@@ -266,7 +278,7 @@ Partial Public Class frmMain
         ' 254.72, which CByte rounds to 255, and 2 s gives 64. Val reads only "." as a decimal
         ' point, while CSng follows the current culture.
         If Val(rtbBattSvrSleepTm.Text) > Val("7.96") Then
-            Types.RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(CSng("7.96") * 32)
+            Types.RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(Val("7.96") * 32)
         Else
             Types.RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(CSng(rtbBattSvrSleepTm.Text) * 32)
         End If
