@@ -52,9 +52,13 @@ Partial Public Class frmMain
 				 
 			Case "rtbRepDlyTime", "rtbBattSvrSleepTm"
 				' Round the time to two decimals, so 3.14159 becomes 3.14.
-				sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 32 / 32)), 2))
-				If sender.Text >= "7.96" And sender.Text < "8" Then
-					sender.Text = "8"
+				If IsNumeric(sender.Text) Then
+					sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 32 / 32)), 2))
+					If CDbl(sender.Text) >= 7.96 And CDbl(sender.Text) < 8 Then
+						sender.Text = "8"
+					End If
+				Else
+					sender.Text = OldValue
 				End If
 				If Range.CompareMinMaxRTB(sender) Then
 					OldValue = sender.text
@@ -66,9 +70,13 @@ Partial Public Class frmMain
 				End If
 				
 			Case "rtbCALLTONEDuration"
-				sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 16 / 16)), 2))
-				If sender.Text >= "7.96" And sender.Text < "8" Then
-					sender.Text = "8"
+				If IsNumeric(sender.Text) Then
+					sender.Text = CStr(Math.Round(CDbl(CStr(CSng(sender.Text) * 16 / 16)), 2))
+					If CDbl(sender.Text) >= 7.96 And CDbl(sender.Text) < 8 Then
+						sender.Text = "8"
+					End If
+				Else
+					sender.Text = OldValue
 				End If
 				If Range.CompareMinMaxRTB(sender) Then
 					OldValue = sender.text
