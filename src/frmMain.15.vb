@@ -57,7 +57,8 @@ Partial Public Class frmMain
 
 				Next
 
-				rtbTerminal.AppendText(Echo)
+				Dim Received As String = Echo
+				Me.BeginInvoke(New Action(Sub() rtbTerminal.AppendText(Received)))
 
 			End If
 
@@ -437,9 +438,13 @@ Partial Public Class frmMain
 			Timer2.Enabled = True
 			' Both buffers are cleared before the request, so the capture holds only the radio's
 			' reply to this command.
-			SerialPort1.DiscardInBuffer()
-			SerialPort1.DiscardOutBuffer()
-			SerialPort1.Write(Out)
+			If SerialPort1.IsOpen Then
+				SerialPort1.DiscardInBuffer()
+				SerialPort1.DiscardOutBuffer()
+				SerialPort1.Write(Out)
+			Else
+				S19MessageDetection = 100
+			End If
 			tcMain.Enabled = False
 
 			' Waits here until Timer1 ends the capture: each 100 ms tick that finds no bytes adds
