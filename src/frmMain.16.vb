@@ -383,6 +383,7 @@ Partial Public Class frmMain
         ' year on the unit and the old week left in place.
         New_Weeknum = Microsoft.VisualBasic.Right(rtbWeek.Text, 2)
         Types.RadioData.ReadOnlys.EEDOMWK = CByte(New_Weeknum)
+        New_Weeknum = Microsoft.VisualBasic.Right("0" & New_Weeknum, 2)
         message = "*02" + formattedHexint(91, 4)
         For j = 1 To 2
             message = message + Microsoft.VisualBasic.Right("00" + Microsoft.VisualBasic.Trim(Hex(Asc(Mid(New_Weeknum, j, 1)))), 2)
