@@ -283,10 +283,15 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This runs on the detection thread that raised FoundUSB, not on the UI thread.
+    ''' This runs on the detection thread that raised FoundUSB and hands the menu changes to the
+    ''' UI thread.
     ''' </summary>
     Public Sub FoundUSBEventHandler()
-        EnableMenus_wComm()
+        If InvokeRequired Then
+            BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf EnableMenus_wComm))
+        Else
+            EnableMenus_wComm()
+        End If
 
     End Sub
     ''' <summary>

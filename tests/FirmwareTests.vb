@@ -80,6 +80,7 @@ Public Class FirmwareTests
                 f.StartThread()
                 Dim until As Date = Now.AddSeconds(15)
                 Do
+                    Application.DoEvents()
                     Threading.Thread.Sleep(100)
                 Loop Until f._menuRadio_0.Enabled And CurrComPort = 61 Or Now > until
                 Assert.True(ListenForModel(0, ModelName, 0, MemMapId), Echo & "|" & CurrComPort)
