@@ -69,13 +69,15 @@ Partial Public Class frmMain
             SerialPort1.DiscardOutBuffer()
 
             SerialPort1.Write("???")
-            ' Timer counts seconds since midnight; the loop polls for up to about one second, or
-            ' until at least two bytes arrive.
-            MaxWait2 = Microsoft.VisualBasic.DateAndTime.Timer
+            ' An elapsed-time counter is used; the loop polls for up to about one second, or
+            ' until at least four bytes arrive.
+            Dim probeTimer As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+            MaxWait2 = 0
             Do
+                Sleep(10)
                 i = SerialPort1.BytesToRead
-                timer_start = Microsoft.VisualBasic.DateAndTime.Timer
-            Loop Until i >= 2 Or timer_start > MaxWait2 + 1
+                timer_start = probeTimer.Elapsed.TotalSeconds
+            Loop Until i >= 4 Or timer_start > MaxWait2 + 1
 
 
             'handle model response
@@ -112,9 +114,9 @@ Partial Public Class frmMain
             tsmDMR_Series.PerformClick()
         ElseIf e.Alt And e.KeyValue() = Keys.F4 Then
             Me.Close()
-        ElseIf e.Control And e.KeyValue() = Keys.Control And e.KeyValue() = Keys.Tab And Not mTuneRadio.Checked Then
+        ElseIf e.Control And e.KeyValue() = Keys.Tab And Not mTuneRadio.Checked Then
             mRadio_Click(mradioTerminal, New System.EventArgs())
-        ElseIf e.Control And e.KeyValue() = Keys.Control And e.KeyValue() = Keys.Tab Then
+        ElseIf e.Control And e.KeyValue() = Keys.Tab Then
             mRadio_Click(mradioTerminal, New System.EventArgs())
         ElseIf e.KeyValue() = Keys.Escape AndAlso mradioTerminal.Checked Then
             mRadio_Click(mradioTerminal, New System.EventArgs())
@@ -215,8 +217,8 @@ Partial Public Class frmMain
 
         LabelStatus.Text = "Reading Radio"
 
-        ' If the data read fails, the panels are left as they were, but the menus below are still
-        ' enabled and True is returned.
+        ' If the data read fails, the panels are left as they were, the menus are re-enabled
+        ' and False is returned.
         If Comm.readCurrRadioData() Then
             If DMR_model Then 'preempting
                 pnlMain_DMR.BringToFront()
@@ -225,6 +227,12 @@ Partial Public Class frmMain
                 pnlAnalogMain.BringToFront()
                 LoadAnalogMainFormData("")
             End If
+        Else
+            ResetStatusBar()
+            Me.EnableMenus("")
+            Me.Cursor = Cursors.Default
+            Reading = False
+            Exit Function
         End If
         EnableMenus("mradioRead")
         mradioProgram.Enabled = True
@@ -607,7 +615,9 @@ Partial Public Class frmMain
                 ' The radio is read again only when the attached model or type differs from what
                 ' is loaded, so tuning works on that radio's data.
                 If ModelName <> MyModelName Or RadioType <> ModelId Then
-                    ReadRadio()
+                    If Not ReadRadio() Then
+                        Exit Sub
+                    End If
                 End If
 
                 Sleep(255)
@@ -629,6 +639,9 @@ Partial Public Class frmMain
                 LabelStatus.Text = "Reading Tune Data"
 
                 If Not ReadAlignmentData() Then
+                    EnableMenus("")
+                    ResetStatusBar()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
 
