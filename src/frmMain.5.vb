@@ -77,6 +77,7 @@ Partial Public Class frmMain
                         Comm.ResetStatusBar()
                         Me.Cursor = Cursors.Default
                         Beep()
+                        EnableMenus("")
                         Return
                     End If
 
@@ -144,6 +145,7 @@ Partial Public Class frmMain
                         Comm.ResetStatusBar()
                         Me.Cursor = Cursors.Default
                         Beep()
+                        EnableMenus("")
                         Return
                     End If
 
@@ -193,8 +195,6 @@ Partial Public Class frmMain
                         Return
                     End If
 
-
-                    Stop
 
                     ' The values captured by ListenForModel are passed through unchanged to the
                     ' analog write.
