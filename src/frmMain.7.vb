@@ -76,7 +76,11 @@ Partial Public Class frmMain
                 rtbFreqAdj.SelectionAlignment = HorizontalAlignment.Center
                 cmd = formattedHex(_hsbAdjust_1.Value, 2)
             ElseIf NowTuning = 2 Then
-                digfreqadj = CByte(255 + _hsbAdjust_1.Value + 1)
+                If _hsbAdjust_1.Value >= 0 Then
+                    digfreqadj = CByte(_hsbAdjust_1.Value)
+                Else
+                    digfreqadj = CByte(255 + _hsbAdjust_1.Value + 1)
+                End If
                 cmd = formattedHex(digfreqadj, 2)
             End If
         End If
