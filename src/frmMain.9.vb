@@ -143,6 +143,7 @@ Partial Public Class frmMain
                         tlpMessage1.Enabled = True
                         tlpMessage1_c.Enabled = True
                         lblMessage1_ColorCode.Enabled = True
+                        cmbMessage1_ColorCode.Enabled = True
                         If .DMRPrefs.GroupID(3) = 0 Then
                             chkMessage1GroupID.Checked = False
                             rtbMessage1GroupID.Enabled = False
@@ -222,6 +223,7 @@ Partial Public Class frmMain
                         tlpMessage2.Enabled = True
                         tlpMessage2_c.Enabled = True
                         lblMessage2_ColorCode.Enabled = True
+                        cmbMessage2_ColorCode.Enabled = True
                         If .DMRPrefs.GroupID(4) = 0 Then
                             chkMessage2GroupID.Checked = False
                             rtbMessage2GroupID.Enabled = False
@@ -297,6 +299,7 @@ Partial Public Class frmMain
                         tlpMessage3.Enabled = True
                         tlpMessage3_c.Enabled = True
                         lblMessage3_ColorCode.Enabled = True
+                        cmbMessage3_ColorCode.Enabled = True
 
                         If .DMRPrefs.GroupID(5) = 0 Then
                             chkMessage3GroupID.Checked = False
@@ -373,6 +376,7 @@ Partial Public Class frmMain
                         tlpMessage4.Enabled = True
                         tlpMessage4_c.Enabled = True
                         lblMessage4_ColorCode.Enabled = True
+                        cmbMessage4_ColorCode.Enabled = True
                         If .DMRPrefs.GroupID(6) = 0 Then
                             chkMessage4GroupID.Checked = False
                             rtbMessage4GroupID.Enabled = False
@@ -425,7 +429,7 @@ Partial Public Class frmMain
                 ' first week with four days. It is not read from the radio. Format "0#" pads to
                 ' two digits, so week 5 shows "05".
                 Dim dte As Integer = DatePart(DateInterval.WeekOfYear, Date.Today, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
-                Dim yr As Integer = DatePart(DateInterval.Year, Date.Today, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+                Dim yr As Integer = Date.Today.AddDays(4 - Weekday(Date.Today, FirstDayOfWeek.Monday)).Year
                 rtbYear.Text = yr.ToString
                 rtbYear.SelectionAlignment = HorizontalAlignment.Center
                 rtbWeek.Text = Format(dte, "0#")
@@ -540,7 +544,7 @@ Partial Public Class frmMain
             ' The raw value counts 1/32 steps. For example, 72 / 32 = 2.25 is shown as "2.25", and
             ' results of 7.96 or more are shown as "8".
             TurnOffFl = RadioData.UserPrefs.PWRSTRBOFFTIM / 32
-            If TurnOffFl >= "7.96" Then
+            If CDbl(TurnOffFl) >= 7.96 Then
                 rtbBattSvrSleepTm.Text = "8"
             Else
                 rtbBattSvrSleepTm.Text = Math.Round(CDbl(CStr(RadioData.UserPrefs.PWRSTRBOFFTIM / 32)), 2)
