@@ -188,6 +188,7 @@ L0:
             If VB.Right(AudioFileName, 4) = "SREC" Or VB.Right(AudioFileName, 3) = "HEX" Or VB.Right(AudioFileName, 3) = "S19" Then
                 firstline = AudioFileReader.ReadLine
             End If 'audiofilename
+            AudioFileReader.Close()
             ' "0" is the Record All button. "1" to "6" pick one message and match the address
             ' table in SetAddress.
             Select Case sender.AccessibleDescription
@@ -304,6 +305,7 @@ L0:
             Catch ex As Exception
             End Try
             FileOpen(3, filename, OpenMode.Binary)
+            Try
             Do While Not AudioFileReader.EndOfStream
                 line = AudioFileReader.ReadLine()
                 If VB.Left(line, 2) = "S3" Then
@@ -339,12 +341,15 @@ L0:
                     n = n + 1
                 End If
             Loop
-            FileClose(3)
+            Finally
+                FileClose(3)
+                AudioFileReader.Close()
+            End Try
         End If
     End Sub
 
     Private Sub cmdPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSenseClosedPlay.Click, cmdSenseOpenedPlay.Click, cmdDMRMessage1Play.Click, cmdDMRMessage2Play.Click, cmdDMRMessage3Play.Click, cmdDMRMessage4Play.Click
-        Dim ByteBuffer As Byte
+        Dim ByteBuffer As Integer
         Call HideStatusBar()
         UpdateAudioStatusBarText("Playing Message. Please Wait.", "")
         Dim cmd As String = "????"
