@@ -93,8 +93,9 @@ Partial Class frmAnalogConvChan
                 End If
 
                 EnterFreq(e, sender)
+                i = Asc(e.KeyChar)
 
-                ' The key read before EnterFreq is written back here. Enter becomes Chr(0) and is
+                ' The key as EnterFreq left it is written back here. Enter becomes Chr(0) and is
                 ' marked handled, so no newline reaches the box.
                 If i = Keys.Enter Then i = 0
                 e.KeyChar = Chr(i)
