@@ -61,7 +61,7 @@ Partial Class frmAnalogConvChan
                 ' 254.72, which CByte rounds to 255, so the result stays within a byte. For
                 ' example, 1.5 gives 48.
                 If Val(rtbDecodeAllCallDur.Text) > 7.96 Then
-                    Temp_RadioData.PrimaryInfo(SP).DurationAll = CByte("7.96" * 32)
+                    Temp_RadioData.PrimaryInfo(SP).DurationAll = CByte(Val("7.96") * 32)
                 Else
                     Temp_RadioData.PrimaryInfo(SP).DurationAll = CByte(rtbDecodeAllCallDur.Text * 32)
                 End If
@@ -87,7 +87,7 @@ Partial Class frmAnalogConvChan
 
             If rtbDecode1stDur.Text <> "" Then
                 If Val(rtbDecode1stDur.Text) > 7.96 Then
-                    Temp_RadioData.PrimaryInfo(SP).Duration1 = CByte("7.96" * 32)
+                    Temp_RadioData.PrimaryInfo(SP).Duration1 = CByte(Val("7.96") * 32)
                 Else
                     ' The same 1/32 scaling and 7.96 clamp as the All Call duration.
                     Temp_RadioData.PrimaryInfo(SP).Duration1 = CByte(rtbDecode1stDur.Text * 32)
@@ -112,7 +112,7 @@ Partial Class frmAnalogConvChan
             End If
             If rtbDecode2ndDur.Text <> "" Then
                 If Val(rtbDecode2ndDur.Text) > 7.96 Then
-                    Temp_RadioData.PrimaryInfo(SP).Duration2 = CByte("7.96" * 32)
+                    Temp_RadioData.PrimaryInfo(SP).Duration2 = CByte(Val("7.96") * 32)
                 Else
                     Temp_RadioData.PrimaryInfo(SP).Duration2 = CByte(rtbDecode2ndDur.Text * 32)
                 End If

@@ -157,7 +157,7 @@ Partial Friend Class frmAnalogConvChan
                     ' Durations are stored in 1/32 second units, so 8 shows as 0.25 s and 256 as 8
                     ' s, the range given in the tooltips.
                     fw_table1 = Temp_RadioData.PrimaryInfo(SP).DurationAll / 32
-                    If fw_table1 > "7.96" Then
+                    If CDbl(fw_table1) > 7.96 Then
                         rtbDecodeAllCallDur.Text = "8"
                     Else
                         rtbDecodeAllCallDur.Text = Math.Round(Temp_RadioData.PrimaryInfo(SP).DurationAll / 32, 2).ToString
@@ -168,7 +168,7 @@ Partial Friend Class frmAnalogConvChan
 
                 If (chkGroupCall.Checked) Then
                     fw_table1 = Temp_RadioData.PrimaryInfo(SP).DurationAll / 32
-                    If fw_table1 > "7.96" Then
+                    If CDbl(fw_table1) > 7.96 Then
                         rtbDecodeAllCallDur.Text = "8"
                     Else
                         rtbDecodeAllCallDur.Text = Math.Round(Temp_RadioData.PrimaryInfo(SP).DurationAll / 32, 2).ToString

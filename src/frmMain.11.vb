@@ -288,7 +288,7 @@ Partial Public Class frmMain
         ' 7.96 cap as the sleep time. It replaces the values assigned to that field earlier in
         ' this method.
         If Val(My.Forms.Hold.rtbRepDlyTime.Text) > Val("7.96") Then
-            Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(CSng("7.96") * 32)
+            Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(Val("7.96") * 32)
         Else
             Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(CSng(My.Forms.Hold.rtbRepDlyTime.Text) * 32)
         End If

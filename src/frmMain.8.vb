@@ -379,7 +379,7 @@ Partial Public Class frmMain
         ' Sleep time is stored in 1/32 s steps, e.g. 2.5 s stores as 80. The cap gives 7.96 * 32 =
         ' 254.72, which CByte rounds to 255.
         If Val(rtbBattSvrSleepTm.Text) > Val("7.96") Then
-            RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(CSng("7.96") * 32)
+            RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(Val("7.96") * 32)
         Else
             RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(CSng(rtbBattSvrSleepTm.Text) * 32)
         End If
@@ -479,9 +479,8 @@ Partial Public Class frmMain
         chkPTTProg.CheckState = IIf(RadioData.UserPrefs.PTTPROGMDENA, CheckState.Checked, CheckState.Unchecked)
         tmpHold2 = CStr(RadioData.UserPrefs.PWRSTRBOFFTIM / 32)
 
-        ' This compares strings, not numbers. It orders correctly only because the stored byte
-        ' tops out at 255/32 = 7.96875, so 255 is the only value shown as 8.
-        If tmpHold2 >= "7.96" Then
+        ' The stored byte tops out at 255/32 = 7.96875, so 255 is the only value shown as 8.
+        If CDbl(tmpHold2) >= 7.96 Then
             rtbBattSvrSleepTm.Text = "8"
         Else
             ' The value is rounded to two places, e.g. 80 gives
@@ -491,7 +490,7 @@ Partial Public Class frmMain
         rtbBattSvrSleepTm.SelectionAlignment = HorizontalAlignment.Center
 
         tmpHold2 = CStr(RadioData.UserPrefs.PwrStrobActiveDelay / 32)
-        If tmpHold2 >= "7.96" Then
+        If CDbl(tmpHold2) >= 7.96 Then
             rtbBattSvrDelayTm.Text = "8"
         Else
             rtbBattSvrDelayTm.Text = Math.Round(CDbl(RadioData.UserPrefs.PwrStrobActiveDelay / 32), 2)

@@ -555,7 +555,7 @@ Partial Public Class frmMain
             Hold.rtbResetTime.SelectionAlignment = HorizontalAlignment.Center
 
             TurnOffFl = RadioData.UserPrefs.WeatherAlertTimeout / 32
-            If TurnOffFl >= "7.96" Then
+            If CDbl(TurnOffFl) >= 7.96 Then
                 Hold.rtbRepDlyTime.Text = "8"
             Else
                 Hold.rtbRepDlyTime.Text = Math.Round(CDbl(CStr(RadioData.UserPrefs.WeatherAlertTimeout / 32)), 2)
