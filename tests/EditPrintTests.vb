@@ -115,10 +115,11 @@ Public Class EditPrintTests
     End Sub
 
     ''' <summary>A custom frequency: the DMR image holds FreqId 0, the band, then the frequency in
-    ''' Hz low byte first; the analog channel row the UHF code 451 * 160 - 47616, high byte first.</summary>
+    ''' Hz low byte first; the analog channel row the UHF code 451 * 160 - 47616, high byte first,
+    ''' for receive and again for transmit.</summary>
     <Theory>
     <InlineData("LM-700", 71, "cmbTableSelection", 4, "151.820000", 0, "0004E0960C09")>
-    <InlineData("LM-600", 72, "cmbRxFrqTable", 0, "451.00000", &H20, "5FE0")>
+    <InlineData("LM-600", 72, "cmbRxFrqTable", 0, "451.00000", &H20, "5FE05FE0")>
     Public Sub RadioFrequencyIsProgrammedAndAFreshReadShowsIt(model As String, port As Short, custom As String, index As Integer, freq As String, address As Integer, image As String)
         Using radio As New StandInRadio(model, port)
             Read()
