@@ -2,7 +2,7 @@ Imports LM_PCPS
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Issue 7: the Edit menu's dialogs and tab items, and File > Print, Print Preview and Page Setup,
+''' The Edit menu's dialogs and tab items, and File > Print, Print Preview and Page Setup,
 ''' driven through frmMain's menu handlers, against a stand-in radio where the job reads or
 ''' programs it.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports LM_PCPS
 
 ''' <summary>
-''' Upgrade of the DMR board's firmware (issue 6) and the rules it rests on: the file's header,
+''' Upgrade of the DMR board's firmware and the rules it rests on: the file's header,
 ''' the reading of its Intel HEX records and the check of each block the radio returns.
 ''' </summary>
 Public Class FirmwareTests

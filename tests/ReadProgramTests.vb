@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports LM_PCPS
 
 ''' <summary>
-''' Radio > Read and Program, the password, File > Save and Open (issue 3), and the rules of the
+''' Radio > Read and Program, the password, File > Save and Open, and the rules of the
 ''' configuration image they rest on.
 ''' </summary>
 Public Class ReadProgramTests
