@@ -18,9 +18,7 @@ Partial Public Class frmMain
 
         Dim i As Integer
         Dim value As String
-        Dim timer_start As Double
         Dim status As String
-        Dim MaxWait2 As Double
 
         status = "COM" + CStr(CurrComPort)
 
@@ -72,12 +70,10 @@ Partial Public Class frmMain
             ' An elapsed-time counter is used; the loop polls for up to about one second, or
             ' until at least four bytes arrive.
             Dim probeTimer As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
-            MaxWait2 = 0
             Do
                 Sleep(10)
                 i = SerialPort1.BytesToRead
-                timer_start = probeTimer.Elapsed.TotalSeconds
-            Loop Until i >= 4 Or timer_start > MaxWait2 + 1
+            Loop Until i >= 4 Or probeTimer.Elapsed.TotalSeconds > 1
 
 
             'handle model response
