@@ -9,8 +9,8 @@ Public Class DetectUSB
     Public Event FoundUSB()
 
     ''' <summary>
-    ''' Blocks until a radio is seen, calling FindPorts2 again each pass while CurrComPort is still
-    ''' 0, so FoundUSB is raised only after a port number has been read.
+    ''' Blocks until a radio is seen, calling FindPorts2 again half a second after each pass that
+    ''' found none, so FoundUSB is raised only after a port number has been read.
     ''' </summary>
     Public Sub FindPorts()
 
@@ -18,7 +18,7 @@ Public Class DetectUSB
 
         While (CurrComPort = 0)
 
-            FindPorts2()
+            If Not FindPorts2() Then Sleep(500)
 
         End While
 

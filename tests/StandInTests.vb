@@ -28,4 +28,17 @@ Public Class StandInTests
         f.DisableMenusNoComm()
     End Sub
 
+    ''' <summary>With no radio plugged in, detection asks WMI again only after a pause, not in a
+    ''' loop that keeps a processor busy.</summary>
+    <Fact>
+    Public Sub DetectionWithNoRadioPausesBetweenQueries()
+        Dim f As frmMain = LM_PCPS.My.MyProject.Forms.frmMain
+        f.Show()
+        f.StartThread()
+        Dim used As TimeSpan = Process.GetCurrentProcess().TotalProcessorTime
+        Threading.Thread.Sleep(2000)
+        used = Process.GetCurrentProcess().TotalProcessorTime - used
+        Assert.True(used.TotalSeconds < 1, used.ToString())
+    End Sub
+
 End Class
