@@ -95,8 +95,6 @@ Partial Public Class frmMain
                     Dim canProgramRadio As Boolean
                     canProgramRadio = True
 
-                    RadioType = HWID
-
                     If HWID < RadioType Then
                         Dim DataStr As String
 

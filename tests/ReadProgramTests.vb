@@ -169,6 +169,19 @@ Public Class ReadProgramTests
     End Sub
 
     <Fact>
+    Public Sub DmrDataIsNotProgrammedIntoAnAnalogRadio()
+        Using radio As New StandInRadio("LM-700", 35)
+            Read()
+        End Using
+        Using radio As New StandInRadio("LM-600", 36)
+            replies.Enqueue("")
+            f.mRadio_Click(f.mradioProgram, EventArgs.Empty)
+            Assert.Contains("Firmware Version 47 cannot be programmed into a radio with version 46", said.Single())
+            Assert.Equal("STAND-IN RADIO", Text(radio.ReadConfig(&H98, 15)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadWithNoRadioAnsweringSaysSoAndLeavesTheMenus()
         Dim silent As Process = Process.Start("socat", "pty,raw,echo=0,link=COM31 EXEC:'sleep 10'")
         While Not File.Exists("COM31")
