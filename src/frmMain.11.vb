@@ -283,15 +283,6 @@ Partial Public Class frmMain
             Types.RadioData.UserPrefs.PWRSTRBOFFTIM = CByte(CSng(rtbBattSvrSleepTm.Text) * 32)
         End If
         Types.RadioData.UserPrefs.InbandDecodeResetTime = CByte(My.Forms.Hold.rtbResetTime.Text)
-        Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(My.Forms.Hold.rtbRepDlyTime.Text)
-        ' This sets the final WeatherAlertTimeout: rtbRepDlyTime seconds times 32, with the same
-        ' 7.96 cap as the sleep time. It replaces the values assigned to that field earlier in
-        ' this method.
-        If Val(My.Forms.Hold.rtbRepDlyTime.Text) > Val("7.96") Then
-            Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(Val("7.96") * 32)
-        Else
-            Types.RadioData.UserPrefs.WeatherAlertTimeout = CByte(CSng(My.Forms.Hold.rtbRepDlyTime.Text) * 32)
-        End If
         Return True
 L0:
         On Error GoTo 0
