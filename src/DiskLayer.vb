@@ -378,7 +378,7 @@ Public Function GetAudioFile(sender As Object, AudioFilename As String) As Boole
     ' Check for File Names within the File Names...
     Select Case sender.AccessibleDescription
         Case "0"  ' All Messages
-            FileNameLen = AudioFilename.Length
+            FileNameLen = FileLen(AudioFilename)
             If FileNameLen < 90 Then
                 MsgBox("File selected is not for All Messages")
                 GoTo GetAudioFileError
