@@ -36,8 +36,8 @@ Partial Public Class frmMain
 
         SerialPort1.Close()
 
-        ' Any exception from setting up, opening or probing the port is swallowed, so a failed
-        ' attempt leaves Connected unchanged.
+        ' An exception from setting up, opening or probing the port shows its message and leaves
+        ' the program disconnected, as the port was closed above.
         Try
 
             SerialPort1.PortName = status
@@ -96,7 +96,8 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            DisableMenusNoComm()
+            MsgBox("Can not open " & status & " " & ex.Message)
         Finally
 
         End Try
