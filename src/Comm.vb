@@ -332,7 +332,7 @@ Module Comm
     ''' PTTPROGMDENA, PSEB; EE_EFlag1 PreAnnounceToneEn, WeatherAlertEn, WeatherAlertRelayEn,
     ''' BatteryOperationEn, LowBatteryAlertEn, BatterySaverEn.
     ''' </summary>
-    Private Sub InBufToAnalogData(ByRef Data As t_Radio, ByVal buf() As Byte)
+    Public Sub InBufToAnalogData(ByRef Data As t_Radio, ByVal buf() As Byte)
         With Data.UserPrefs
             .EFlag0 = buf(EE_EFlag0)
             .RelayOp = .EFlag0 And 1

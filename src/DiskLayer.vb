@@ -129,12 +129,13 @@ Error_writeData:
     End Function
 
     ''' <summary>
-    ''' Opens an .rdf file as readRadioData does (False with MyCancel set on Cancel) and decodes
-    ''' its image into RadioData.
+    ''' Opens an .rdf file as readRadioData does (False with MyCancel set on Cancel), takes the
+    ''' properties of the file's model and decodes its image into RadioData for that model.
     ''' </summary>
     Public Function RecallRadioData() As Boolean
         If Not readRadioData() Then Return False
-        InBuftoDMRData(RadioData, inbuf)
+        frmMain.ModelProperties()
+        If DMR_model Then InBuftoDMRData(RadioData, inbuf) Else InBufToAnalogData(RadioData, inbuf)
         Return True
     End Function
 

@@ -465,7 +465,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
-            If Not CommitRadioData2FormData("") Then
+            If Not If(DMR_model, CommitRadioData2FormData(""), LoadAnalogMainFormData("")) Then
                 MsgBox("Error loading form data...", MsgBoxStyle.Critical, "Form System Error")
                 Reading = False
                 Exit Sub
@@ -476,12 +476,14 @@ Partial Public Class frmMain
             EnableMenus("")
             ResetStatusBar()
             pnlMain_DMR.Visible = True
+            If DMR_model Then pnlMain_DMR.BringToFront() Else pnlAnalogMain.BringToFront()
 
         ElseIf sMenuItem = "mfileSave" Then
 
-            ' Form data is committed into RadioData first, then packed into the output buffer, and
-            ' only then written to disk; a buffer failure exits without a message.
-            If CommitDMRFormData2RadioData() Then
+            ' Form data is committed into RadioData first (from the analog panel for an analog
+            ' model), then packed into the output buffer, and only then written to disk; a buffer
+            ' failure exits without a message.
+            If If(DMR_model, CommitDMRFormData2RadioData(), CommitMainFormData()) Then
                 If Not RadioDataToOutbuf(RadioData, RadioType, ModelName, firmwareRev, MemMapId) Then
                     Exit Sub
                 End If

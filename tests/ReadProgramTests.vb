@@ -149,6 +149,24 @@ Public Class ReadProgramTests
     End Sub
 
     <Fact>
+    Public Sub Lm600SavedFileReopensIntoTheAnalogPanel()
+        Dim rdf As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rdf")
+        Using radio As New StandInRadio("LM-600", 37)
+            Read()
+        End Using
+        f.rtbDelayMessagePlayback.Text = "6"
+        replies.Enqueue(rdf)
+        f.mFile_Click(f.mfileSave, EventArgs.Empty)
+        f.rtbDelayMessagePlayback.Text = "3"
+        replies.Enqueue(rdf)
+        f.mFile_Click(f.mfileOpen, EventArgs.Empty)
+        File.Delete(rdf)
+        Assert.Equal(2, said.Count)
+        Assert.Equal("6", f.rtbDelayMessagePlayback.Text)
+        Assert.True(f.pnlAnalogMain.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Lm600ReadsIntoTheAnalogPanelAndProgramsBack()
         Using radio As New StandInRadio("LM-600", 31)
             Read()
