@@ -149,24 +149,6 @@ Public Class ReadProgramTests
     End Sub
 
     <Fact>
-    Public Sub Lm600SavedFileReopensIntoTheAnalogPanel()
-        Dim rdf As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rdf")
-        Using radio As New StandInRadio("LM-600", 37)
-            Read()
-        End Using
-        f.rtbDelayMessagePlayback.Text = "6"
-        replies.Enqueue(rdf)
-        f.mFile_Click(f.mfileSave, EventArgs.Empty)
-        f.rtbDelayMessagePlayback.Text = "3"
-        replies.Enqueue(rdf)
-        f.mFile_Click(f.mfileOpen, EventArgs.Empty)
-        File.Delete(rdf)
-        Assert.Equal(2, said.Count)
-        Assert.Equal("6", f.rtbDelayMessagePlayback.Text)
-        Assert.True(f.pnlAnalogMain.Visible)
-    End Sub
-
-    <Fact>
     Public Sub Lm600ReadsIntoTheAnalogPanelAndProgramsBack()
         Using radio As New StandInRadio("LM-600", 31)
             Read()
@@ -184,6 +166,18 @@ Public Class ReadProgramTests
             Assert.Equal(New Byte() {1, &H20}, radio.ReadConfig(0, 2).Select(Function(b) CByte(b And &H21)))
             Assert.Equal(New Byte() {6}, radio.ReadConfig(&H10, 1))
         End Using
+        ' File > Save takes the analog panel, and File > Open brings it back there.
+        Dim rdf As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rdf")
+        f.rtbDelayMessagePlayback.Text = "7"
+        replies.Enqueue(rdf)
+        f.mFile_Click(f.mfileSave, EventArgs.Empty)
+        f.rtbDelayMessagePlayback.Text = "3"
+        replies.Enqueue(rdf)
+        f.mFile_Click(f.mfileOpen, EventArgs.Empty)
+        File.Delete(rdf)
+        Assert.Equal(3, said.Count)
+        Assert.Equal("7", f.rtbDelayMessagePlayback.Text)
+        Assert.True(f.pnlAnalogMain.Visible)
     End Sub
 
     <Fact>
