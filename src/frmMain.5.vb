@@ -95,6 +95,11 @@ Partial Public Class frmMain
                     Dim canProgramRadio As Boolean
                     canProgramRadio = True
 
+                    If statusMsg = ModelName Then
+                    Else
+                        canProgramRadio = False
+                    End If
+
                     If HWID < RadioType Then
                         Dim DataStr As String
 

@@ -180,16 +180,19 @@ Public Class ReadProgramTests
         Assert.True(f.pnlAnalogMain.Visible)
     End Sub
 
-    <Fact>
-    Public Sub DmrDataIsNotProgrammedIntoAnAnalogRadio()
+    <Theory>
+    <InlineData("LM-600", "Firmware Version 47 cannot be programmed into a radio with version 46")>
+    <InlineData("RIB-700", "LM-700 cannot be programmed into RIB-700")>
+    Public Sub LM700DataIsNotProgrammedIntoAnotherModel(model As String, warning As String)
         Using radio As New StandInRadio("LM-700", 35)
             Read()
         End Using
-        Using radio As New StandInRadio("LM-600", 36)
+        f.rtbDMRCustID.Text = "LM-700 DATA"
+        Using radio As New StandInRadio(model, 36)
             replies.Enqueue("")
             f.mRadio_Click(f.mradioProgram, EventArgs.Empty)
-            Assert.Contains("Firmware Version 47 cannot be programmed into a radio with version 46", said.Single())
-            Assert.Equal("STAND-IN RADIO", Text(radio.ReadConfig(&H98, 15)))
+            Assert.Contains(warning, said.Single())
+            Assert.NotEqual("LM-700 DATA", Text(radio.ReadConfig(&H36, 11)))
         End Using
     End Sub
 
