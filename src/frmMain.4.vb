@@ -471,6 +471,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
+            WaitForModel = False
             ' get the enable menu changes from type
             EnableMenus(eventSender.name)
             EnableMenus("")

@@ -224,9 +224,10 @@ Partial Public Class frmMain
 #Region "Code to handle USB Disconnect/Reconnect"
 
     ''' <summary>
-    ''' This Boolean field starts as False.
+    ''' True until a read or an opened file has given the model; while it is, connecting a radio
+    ''' leaves Radio > Program off.
     ''' </summary>
-    Private WaitForModel As Boolean
+    Private WaitForModel As Boolean = True
 
     'BEGIN CODE FOR HANDLING USB DISCONNECT
 
